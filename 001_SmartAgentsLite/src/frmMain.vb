@@ -237,7 +237,7 @@ System.Diagnostics.FileVersionInfo.GetVersionInfo(Application.StartupPath() + "\
     End Sub
 
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        frmLICCalculator.Close()
+        frmCalc.Close()
         Application.Exit()
         End
     End Sub
@@ -537,8 +537,8 @@ System.Diagnostics.FileVersionInfo.GetVersionInfo(Application.StartupPath() + "\
     End Sub
 
     Private Sub ImportPolicyDataOnlineToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        frmPolicyImport.MdiParent = Me
-        frmPolicyImport.Show()
+        frmImportPolicy.MdiParent = Me
+        frmImportPolicy.Show()
     End Sub
 
     Private Sub DeleteCustomerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteCustomerToolStripMenuItem.Click

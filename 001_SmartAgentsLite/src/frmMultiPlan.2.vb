@@ -1,14 +1,14 @@
 Partial Public Class frmMultiPlan
     Inherits System.Windows.Forms.Form
 
-    Dim objcon3 As ClassLIC
-    Dim cmd As OleDb.OleDbCommand
-    Dim objcon As ClassCon
-    Dim cmd2 As OleDb.OleDbCommand
-    Dim cmdM As OleDb.OleDbCommand
-    Dim objconM As ClassCon
-    Dim cmdcx As OleDb.OleDbCommand
-    Dim objconcx As ClassCon
+    Dim objcon3 As New ClassLIC
+    Dim cmd As New OleDb.OleDbCommand
+    Dim objcon As New ClassCon
+    Dim cmd2 As New OleDb.OleDbCommand
+    Dim cmdM As New OleDb.OleDbCommand
+    Dim objconM As New ClassCon
+    Dim cmdcx As New OleDb.OleDbCommand
+    Dim objconcx As New ClassCon
 
     Friend WithEvents txtQuotNo As System.Windows.Forms.TextBox
     Friend WithEvents txtPhone As System.Windows.Forms.TextBox

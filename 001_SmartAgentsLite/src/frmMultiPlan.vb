@@ -3,6 +3,12 @@ Imports System.Data.OleDb
 Partial Public Class frmMultiPlan
     Inherits System.Windows.Forms.Form
 
+    Dim objcon2 As New ClassCon
+    Dim objcon10 As New ClassLIC
+    Dim cmd10 As New OleDbCommand
+    Dim objcon11Y As New ClassLIC
+    Dim cmd11Y As New OleDbCommand
+
     ''' <summary>
     ''' Builds the yearly illustration for the quotation in txtQuotNo and writes one mpTemp row
     ''' for each policy year from 1 to txtTerm. Several text boxes hold running state between
@@ -953,4 +959,28 @@ Partial Public Class frmMultiPlan
         End If
     End Sub
 
+    Private Sub ClearDB()
+    End Sub
+    Private Sub DelDB()
+    End Sub
+    Private Sub QuotNo()
+    End Sub
+    Private Sub Faktors()
+    End Sub
+    Private Sub AccidentBenefit()
+    End Sub
+    Private Sub LargeSum()
+    End Sub
+    Private Sub Premium_Calc()
+    End Sub
+    Private Sub AddingDataRow()
+    End Sub
+    Private Sub PlanPPT()
+    End Sub
+    Private Sub Loader()
+    End Sub
+    Private Sub PlanTerms()
+    End Sub
+    Private Sub ComboPlanName()
+    End Sub
 End Class

@@ -13,12 +13,12 @@ Partial Public Class frmNewClient
     Friend WithEvents txtAccidentFigure As System.Windows.Forms.TextBox
     Friend WithEvents txtB As System.Windows.Forms.TextBox
 
-    Private objcon13 As ClassLIC
-    Private cmd13 As System.Data.OleDb.OleDbCommand
-    Private objcon14 As ClassLIC
-    Private cmd14 As System.Data.OleDb.OleDbCommand
-    Private objcon15 As ClassLIC
-    Private cmd15 As System.Data.OleDb.OleDbCommand
+    Private objcon13 As New ClassLIC
+    Private cmd13 As New System.Data.OleDb.OleDbCommand
+    Private objcon14 As New ClassLIC
+    Private cmd14 As New System.Data.OleDb.OleDbCommand
+    Private objcon15 As New ClassLIC
+    Private cmd15 As New System.Data.OleDb.OleDbCommand
 
     ''' <summary>
     ''' Builds the shown premium from the per-thousand rate in txtMainFactors, the deduction in
@@ -281,5 +281,11 @@ Partial Public Class frmNewClient
         If cmbPlan_Name.Text = "186" Then
             txtAccidentFigure.Text = 0
         End If
+    End Sub
+    Private Sub PlanPPT()
+    End Sub
+    Private Sub Faktors()
+    End Sub
+    Private Sub LargeSum()
     End Sub
 End Class

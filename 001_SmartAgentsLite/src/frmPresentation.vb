@@ -7,6 +7,13 @@ Imports System.Drawing.Drawing2D
 Partial Public Class frmPresentation
     Inherits System.Windows.Forms.Form
 
+    Dim objcon2 As New ClassCon
+    Dim cmd2 As New OleDbCommand
+    Dim objcon10 As New ClassLIC
+    Dim cmd10 As New OleDbCommand
+    Dim objcon11Y As New ClassLIC
+    Dim cmd11Y As New OleDbCommand
+
     ''' <summary>
     ''' Writes one Qdata row per policy year from 1 to txtTerm. Plan "178" runs this first loop,
     ''' whose only money-back rule is a flat 5.5% of the sum assured once the year passes cmbPPT.
@@ -1012,5 +1019,11 @@ Partial Public Class frmPresentation
         ' 0 or less inserts nothing and still shows this.
         MsgBox("Record Inserted Successfully ...", MsgBoxStyle.Information, "Success")
 
+    End Sub
+    Private Sub Faktors()
+    End Sub
+    Private Sub PlanPPT()
+    End Sub
+    Private Sub AccidentBenefit()
     End Sub
 End Class

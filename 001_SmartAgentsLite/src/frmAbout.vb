@@ -1,0 +1,3 @@
+Public Class frmAbout
+
+End Class

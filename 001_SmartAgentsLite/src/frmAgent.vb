@@ -1,0 +1,3 @@
+Public Class frmAgent
+
+End Class

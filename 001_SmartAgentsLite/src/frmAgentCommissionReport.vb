@@ -1,0 +1,3 @@
+Public Class frmAgentCommissionReport
+
+End Class

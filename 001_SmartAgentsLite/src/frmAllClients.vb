@@ -1,0 +1,3 @@
+Public Class frmAllClients
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmClientDetailsRegister
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmClientFamily
+
+End Class

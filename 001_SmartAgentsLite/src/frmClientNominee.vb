@@ -1,0 +1,3 @@
+Public Class frmClientNominee
+
+End Class

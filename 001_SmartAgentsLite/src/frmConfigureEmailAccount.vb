@@ -1,0 +1,3 @@
+Public Class frmConfigureEmailAccount
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmCoverImages
+
+End Class

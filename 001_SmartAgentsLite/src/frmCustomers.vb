@@ -1,0 +1,3 @@
+Public Class frmCustomers
+
+End Class

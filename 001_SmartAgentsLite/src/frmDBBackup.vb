@@ -1,0 +1,3 @@
+Public Class frmDBBackup
+
+End Class

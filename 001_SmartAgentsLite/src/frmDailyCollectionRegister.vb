@@ -1,0 +1,3 @@
+Public Class frmDailyCollectionRegister
+
+End Class

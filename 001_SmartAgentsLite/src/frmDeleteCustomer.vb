@@ -1,0 +1,3 @@
+Public Class frmDeleteCustomer
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmDeleteMixedPlans
+
+End Class

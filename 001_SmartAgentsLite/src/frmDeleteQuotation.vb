@@ -1,0 +1,3 @@
+Public Class frmDeleteQuotation
+
+End Class

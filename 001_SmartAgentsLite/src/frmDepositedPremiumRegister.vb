@@ -1,0 +1,3 @@
+Public Class frmDepositedPremiumRegister
+
+End Class

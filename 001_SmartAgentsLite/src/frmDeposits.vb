@@ -1,0 +1,3 @@
+Public Class frmDeposits
+
+End Class

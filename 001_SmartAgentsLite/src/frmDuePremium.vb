@@ -1,0 +1,3 @@
+Public Class frmDuePremium
+
+End Class

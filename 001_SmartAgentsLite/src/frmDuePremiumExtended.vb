@@ -1,0 +1,3 @@
+Public Class frmDuePremiumExtended
+
+End Class

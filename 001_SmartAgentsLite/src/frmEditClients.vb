@@ -1,0 +1,3 @@
+Public Class frmEditClients
+
+End Class

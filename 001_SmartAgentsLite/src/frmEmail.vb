@@ -1,0 +1,3 @@
+Public Class frmEmail
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmImportPolicy
+
+End Class

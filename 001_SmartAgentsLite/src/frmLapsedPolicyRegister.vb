@@ -1,0 +1,3 @@
+Public Class frmLapsedPolicyRegister
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmMedicalHistory
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmMultiplePlanPresentationReport
+
+End Class

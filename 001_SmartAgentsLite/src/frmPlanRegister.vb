@@ -1,0 +1,3 @@
+Public Class frmPlanRegister
+
+End Class

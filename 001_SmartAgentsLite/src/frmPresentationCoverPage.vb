@@ -1,0 +1,3 @@
+Public Class frmPresentationCoverPage
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmQuotation
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmReceivedPremiumRegister
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmRecevPremInPart
+
+End Class

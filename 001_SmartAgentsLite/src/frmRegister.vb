@@ -1,0 +1,3 @@
+Public Class frmRegister
+
+End Class

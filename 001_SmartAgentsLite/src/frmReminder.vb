@@ -1,0 +1,3 @@
+Public Class frmReminder
+
+End Class

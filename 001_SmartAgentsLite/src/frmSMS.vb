@@ -1,0 +1,3 @@
+Public Class frmSMS
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmSVCALC
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmViewNAV
+
+End Class
