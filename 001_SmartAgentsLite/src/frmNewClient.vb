@@ -282,10 +282,396 @@ Partial Public Class frmNewClient
             txtAccidentFigure.Text = 0
         End If
     End Sub
+    Private objcon16 As New ClassLIC
+    Private cmd16 As New System.Data.OleDb.OleDbCommand
+    Private objcon17 As New ClassLIC
+    Private cmd17 As New System.Data.OleDb.OleDbCommand
+
+    ''' <summary>
+    ''' Sets cmbPPT to the premium paying term of the plan and term in PlanTerms. If no row
+    ''' matches, the box keeps the term it held before.
+    ''' </summary>
     Private Sub PlanPPT()
+        Dim dr17 As OleDb.OleDbDataReader
+        Try
+            If objcon17.conL.State = ConnectionState.Closed Then
+                objcon17.conL.Open()
+            End If
+            cmd17 = New OleDb.OleDbCommand("select PPT from PlanTerms where (Plan_No=? and Term=?)", objcon17.conL)
+            cmd17.Parameters.AddWithValue("@Plan_No", cmbPlan_Name.Text)
+            cmd17.Parameters.AddWithValue("@Term", cmbTerm.Text)
+            dr17 = cmd17.ExecuteReader()
+            If dr17.Read Then
+                If IsDBNull(dr17("PPT")) Then
+                    cmbPPT.Text = 0
+                Else
+                    cmbPPT.Text = dr17("PPT")
+                End If
+            End If
+            dr17.Close()
+            objcon17.conL.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
+    ''' <summary>
+    ''' Reads the yearly premium per thousand sum assured for the plan, age and term from
+    ''' PremiumRates into txtMainFactors, with the yearly and half-yearly rebates in percent. If no
+    ''' row matches, the three boxes keep what they held before.
+    ''' </summary>
     Private Sub Faktors()
+        Dim dr16 As OleDb.OleDbDataReader
+        Try
+            If objcon16.conL.State = ConnectionState.Closed Then
+                objcon16.conL.Open()
+            End If
+            cmd16 = New OleDb.OleDbCommand("select * from PremiumRates where (Plan_No=? and Age=? and Term=?)", objcon16.conL)
+            cmd16.Parameters.AddWithValue("@Plan_No", cmbPlan_Name.Text)
+            cmd16.Parameters.AddWithValue("@Age", txtAge.Text)
+            cmd16.Parameters.AddWithValue("@Term", cmbTerm.Text)
+            dr16 = cmd16.ExecuteReader()
+            If dr16.Read Then
+                If IsDBNull(dr16("Factors")) Then
+                    txtMainFactors.Text = 0
+                Else
+                    txtMainFactors.Text = dr16("Factors")
+                End If
+                If IsDBNull(dr16("Y_Rebate")) Then
+                    txtYRebate.Text = 0
+                Else
+                    txtYRebate.Text = dr16("Y_Rebate")
+                End If
+                If IsDBNull(dr16("HY_Rebate")) Then
+                    txtHyRebate.Text = 0
+                Else
+                    txtHyRebate.Text = dr16("HY_Rebate")
+                End If
+            End If
+            dr16.Close()
+            objcon16.conL.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
+    ''' <summary>
+    ''' Writes the large-sum rebate for the plan in cmbPlan_Name into txtB, as frmPresentation does.
+    ''' Branches are tested in order and the first match wins; no match leaves txtB as it was.
+    ''' </summary>
     Private Sub LargeSum()
+        Dim sumAssured As Integer = CInt(txtSA.Text)
+        Dim planNo As Integer = CInt(cmbPlan_Name.Text)
+        If planNo = 2 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 2 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 2 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 5 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 5 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 5 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 14 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 14 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 14 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 43 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 0
+        ElseIf planNo = 43 And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) <= 2000000 Then
+            txtB.Text = 1
+        ElseIf planNo = 43 And CDbl(txtSA.Text) >= 2000000 And CDbl(txtSA.Text) <= 5000000 Then
+            txtB.Text = 1.5
+        ElseIf planNo = 43 And CDbl(txtSA.Text) >= 5000000 Then
+            txtB.Text = 2
+        ElseIf planNo = 48 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 48 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 48 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 75 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 75 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 75 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 88 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 88 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 88 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 89 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 89 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 89 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 90 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 90 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 90 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 91 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 91 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 91 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 93 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 93 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 93 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 102 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 102 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 102 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 103 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 103 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 103 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 106 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 106 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 106 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 107 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 107 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 107 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 108 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 108 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 108 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 114 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 2
+        ElseIf planNo = 114 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 2
+        ElseIf planNo = 114 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 133 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 133 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 133 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 136 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 136 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) < 100000 Then
+            txtB.Text = 0
+        ElseIf planNo = 136 And CDbl(txtSA.Text) >= 100000 And CDbl(txtSA.Text) <= 249999 Then
+            txtB.Text = 1
+        ElseIf planNo = 136 And CDbl(txtSA.Text) >= 250000 And CDbl(txtSA.Text) <= 499999 Then
+            txtB.Text = 2
+        ElseIf planNo = 136 And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) <= 1999999 Then
+            txtB.Text = 3
+        ElseIf planNo = 136 And CDbl(txtSA.Text) >= 2000000 And CDbl(txtSA.Text) <= 4999999 Then
+            txtB.Text = 4
+        ElseIf planNo = 136 And CDbl(txtSA.Text) >= 5000000 Then
+            txtB.Text = 5
+        ElseIf planNo = 140 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 140 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 0
+        ElseIf planNo = 140 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 0
+        ElseIf planNo = 147 And CDbl(txtSA.Text) >= 500000 Then
+            txtB.Text = 8
+        ElseIf planNo = 147 And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) <= 499999 Then
+            txtB.Text = 7
+        ElseIf planNo = 147 And CDbl(txtSA.Text) >= 100000 And CDbl(txtSA.Text) <= 199999 Then
+            txtB.Text = 6
+        ElseIf planNo = 147 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 0
+        ElseIf planNo = 148 And CDbl(txtSA.Text) >= 500000 Then
+            txtB.Text = 8
+        ElseIf planNo = 148 And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) <= 499999 Then
+            txtB.Text = 7
+        ElseIf planNo = 148 And CDbl(txtSA.Text) >= 100000 And CDbl(txtSA.Text) <= 199999 Then
+            txtB.Text = 6
+        ElseIf planNo = 148 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 0
+        ElseIf planNo = 149 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 0
+        ElseIf planNo = 149 And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 1
+        ElseIf planNo = 149 And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 1.5
+        ElseIf planNo = 149 And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 1.75
+        ElseIf planNo = 152 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 0
+        ElseIf planNo = 152 And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 0.2
+        ElseIf planNo = 152 And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 0.4
+        ElseIf planNo = 152 And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 0.5
+        ElseIf planNo = 159 And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 159 And CDbl(txtSA.Text) >= 200000 Then
+            txtB.Text = 1
+        ElseIf planNo = 160 And CDbl(txtSA.Text) < 100000 Then
+            txtB.Text = 0
+        ElseIf planNo = 160 And CDbl(txtSA.Text) >= 100000 And CDbl(txtSA.Text) <= 199999 Then
+            txtB.Text = 1
+        ElseIf planNo = 160 And CDbl(txtSA.Text) >= 200000 Then
+            txtB.Text = 2
+        ElseIf planNo = 162 And CDbl(txtSA.Text) < 5000000 Then
+            txtB.Text = 0
+        ElseIf planNo = 162 And CDbl(txtSA.Text) >= 5000000 Then
+            txtB.Text = 0.5
+        ElseIf planNo = 164 And CDbl(txtSA.Text) > 0 Then
+            txtB.Text = 0
+        ElseIf planNo = 165 And CDbl(txtSA.Text) > 0 Then
+            txtB.Text = 0
+        ElseIf planNo = 167 And CDbl(txtSA.Text) < 5000000 Then
+            txtB.Text = 0
+        ElseIf planNo = 167 And CDbl(txtSA.Text) > 5000000 Then
+            txtB.Text = 0.5
+        ElseIf planNo = 168 And CDbl(txtSA.Text) <= 105000 Then
+            txtB.Text = 0
+        ElseIf planNo = 168 And CDbl(txtSA.Text) >= 105000 Then
+            txtB.Text = 2
+        ElseIf planNo = 169 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 0
+        ElseIf planNo = 169 And CDbl(txtSA.Text) >= 105000 And CDbl(txtSA.Text) <= 300000 Then
+            txtB.Text = 1
+        ElseIf planNo = 169 And CDbl(txtSA.Text) >= 305000 Then
+            txtB.Text = 2
+        ElseIf planNo = 174 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 174 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 174 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 1.5
+        ElseIf planNo = 175 And CDbl(txtSA.Text) < 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 175 And CDbl(txtSA.Text) >= 50000 And CDbl(txtSA.Text) <= 99999 Then
+            txtB.Text = 5
+        ElseIf planNo = 175 And CDbl(txtSA.Text) >= 100000 And CDbl(txtSA.Text) <= 199999 Then
+            txtB.Text = 7
+        ElseIf planNo = 175 And CDbl(txtSA.Text) >= 200000 Then
+            txtB.Text = 8
+        ElseIf planNo = 177 And CDbl(txtSA.Text) >= 0 Then
+            txtB.Text = 0
+        ElseIf planNo = 178 And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 178 And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) <= 499999 Then
+            txtB.Text = 1.25
+        ElseIf planNo = 178 And CDbl(txtSA.Text) >= 500000 Then
+            txtB.Text = 2.25
+        ElseIf planNo = 179 And CDbl(txtSA.Text) < 100000 Then
+            txtB.Text = 0
+        ElseIf planNo = 179 And CDbl(txtSA.Text) >= 100000 And CDbl(txtSA.Text) <= 199999 Then
+            txtB.Text = 5
+        ElseIf planNo = 179 And CDbl(txtSA.Text) >= 200000 Then
+            txtB.Text = 7.5
+        ElseIf planNo = 180 And CDbl(txtSA.Text) >= 0 Then
+            txtB.Text = 0
+        ElseIf planNo = 181 And CDbl(txtSA.Text) >= 0 Then
+            txtB.Text = 0
+        ElseIf planNo = 183 And CDbl(txtSA.Text) >= 0 Then
+            txtB.Text = 0
+        ElseIf planNo = 184 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 0
+        ElseIf planNo = 184 And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) <= 499999 Then
+            txtB.Text = 1.5
+        ElseIf planNo = 184 And CDbl(txtSA.Text) >= 500000 Then
+            txtB.Text = 2
+        ElseIf planNo = 185 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 0
+        ElseIf planNo = 185 And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) <= 499999 Then
+            txtB.Text = 1.5
+        ElseIf planNo = 185 And CDbl(txtSA.Text) >= 500000 Then
+            txtB.Text = 2
+        ElseIf planNo = 807 And CDbl(txtSA.Text) < 199999 Then
+            txtB.Text = 0
+        ElseIf planNo = 807 And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) <= 499999 Then
+            txtB.Text = 2
+        ElseIf planNo = 807 And CDbl(txtSA.Text) >= 500000 Then
+            txtB.Text = 3
+        ElseIf planNo = 807 And CDbl(txtSA.Text) < 199999 And CDbl(cmbPPT.Text) = 1 Then
+            txtB.Text = 0
+        ElseIf planNo = 807 And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) <= 499999 And CDbl(cmbPPT.Text) = 1 Then
+            txtB.Text = 4
+        ElseIf planNo = 807 And CDbl(txtSA.Text) >= 500000 And CDbl(cmbPPT.Text) = 1 Then
+            txtB.Text = 6
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "1st" And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 7.5
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 3.75
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 10
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 5
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 12.5
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 6.25
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 15
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 7.5
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "1st" And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 7.5
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 2.5
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 10
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 3.3
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 12.5
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 4.15
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 15
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 5
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "1st" And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 7.5
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 1.85
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 10
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 2.5
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 12.5
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 3.1
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 15
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 3.75
+        End If
     End Sub
 End Class
