@@ -1,5 +1,5 @@
 -- Schema of clientDB.mdb with its reference data, run through the sqlite3 CLI by both builds.
--- Jet-style types: TEXT(n), NUMBER, DATE (stored as text 'yyyy-MM-dd HH:mm:ss'), MEMO.
+-- Jet-style types: TEXT(n), NUMBER, DATE (stored as text 'yyyy-MM-dd HH:mm:ss'), LONGTEXT.
 -- Client and working tables start empty, as on a new installation.
 -- Reference data are plain samples, not a real tariff:
 --   Plans 14 Endowment Assurance (terms 10,15,20,25; PPT = term), 75 Money Back 20 Years
@@ -26,7 +26,7 @@ CREATE TABLE Customers ([policy_type] TEXT(10), [branch] TEXT(10), [policy_no] T
   [income_code] TEXT(50), [entry_date] DATE, [email] TEXT(100), [photo] TEXT(250), [signature] TEXT(250),
   [prem_year] TEXT(10), [accident] TEXT(10));
 CREATE TABLE ClientFamily ([policy_no] TEXT(25), [Member_Name] TEXT(100), [Relation] TEXT(50), [Age] NUMBER, [Health_Status] TEXT(100));
-CREATE TABLE ClientMedicalHistory ([policy_no] TEXT(25), [Illness] TEXT(100), [Illness_Date] DATE, [Doctor] TEXT(100), [Details] MEMO);
+CREATE TABLE ClientMedicalHistory ([policy_no] TEXT(25), [Illness] TEXT(100), [Illness_Date] DATE, [Doctor] TEXT(100), [Details] LONGTEXT);
 CREATE TABLE ClientNominee ([policy_no] TEXT(25), [Nominee_Name] TEXT(100), [Relation] TEXT(50), [Age] NUMBER, [Appointee] TEXT(100));
 
 -- Premium submission (frmPremiumSubmission.Button1, order of its eleven values)
@@ -35,7 +35,7 @@ CREATE TABLE Submission ([policy_no] TEXT(25), [client_name] TEXT(250), [doc] DA
 
 -- Reminders (frmReminders, frmMain.Timer1_Tick: Time is compared with ToShortTimeString text)
 CREATE TABLE Reminder ([Event] TEXT(100), [Event_Type] TEXT(50), [Contact_Person] TEXT(100), [Contact_Number] TEXT(50),
-  [Time] TEXT(20), [Dato] DATE, [Details] MEMO);
+  [Time] TEXT(20), [Dato] DATE, [Details] LONGTEXT);
 
 -- Money back schedule: as 002_updateDatabase Form1.CreateTable4 makes it (dropped from updateDatabase's copy).
 CREATE TABLE MoneyBack ([counter] TEXT(50), [policyno] TEXT(50), [years] DATE, [moneyback] TEXT(50), [reinvestment] TEXT(50));
@@ -79,7 +79,7 @@ CREATE TABLE Acc_162 ([Term] NUMBER, [PPT] NUMBER, [Rates] NUMBER);
 CREATE TABLE Acc_168 ([Term] NUMBER, [PPT] NUMBER, [Rates] NUMBER);
 CREATE TABLE Acc_169 ([Term] NUMBER, [PPT] NUMBER, [Rates] NUMBER);
 -- Plan descriptions (frmPlanDescription: INSERT INTO Descript VALUES(plan name, description))
-CREATE TABLE Descript ([Plan_Name] TEXT(100), [Description] MEMO);
+CREATE TABLE Descript ([Plan_Name] TEXT(100), [Description] LONGTEXT);
 
 INSERT INTO Plans VALUES (14, 'Endowment Assurance', 18, 60, 10, 25, 1, 0, 1, 2);
 INSERT INTO Plans VALUES (75, 'Money Back 20 Years', 18, 45, 20, 20, 1, 0, 1, 2);
