@@ -274,15 +274,21 @@ Namespace Global.System.Data.OleDb
             End Using
             If create Is Nothing Then Throw New OleDbException(Message("no such table: " & table, ""))
             Dim a = create.IndexOf("("c), defs = SplitTop(create.Substring(a + 1, create.LastIndexOf(")"c) - a - 1)), found = False
+            Dim cols As New List(Of String)
             For k = 0 To defs.Count - 1
-                If String.Equals(Regex.Match(defs(k), "^\s*[\[""`]?(\w+)").Groups(1).Value, col, StringComparison.OrdinalIgnoreCase) Then
+                Dim name As String = Regex.Match(defs(k), "^\s*[\[""`]?(\w+)").Groups(1).Value
+                If Regex.IsMatch(name, "^(PRIMARY|UNIQUE|CHECK|FOREIGN|CONSTRAINT)$", RO) Then Continue For
+                cols.Add("[" & name & "]")
+                If String.Equals(name, col, StringComparison.OrdinalIgnoreCase) Then
                     defs(k) = "[" & col & "] " & type
                     found = True
+                    ' A whole number turned into text reads as Jet writes it: 12345, not 12345.0.
+                    If Regex.IsMatch(type, "^\s*(TEXT|CHAR|VARCHAR|LONGTEXT|MEMO)", RO) Then cols(cols.Count - 1) = "CASE WHEN typeof([" & name & "])='real' AND [" & name & "]=CAST([" & name & "] AS INTEGER) THEN CAST(CAST([" & name & "] AS INTEGER) AS TEXT) ELSE [" & name & "] END"
                 End If
             Next
             If Not found Then Throw New OleDbException("no such column: " & col)
             Using tr = con.Inner.BeginTransaction()
-                Exec(con, "CREATE TABLE [jet_alter] (" & String.Join(", ", defs) & "); INSERT INTO [jet_alter] SELECT * FROM [" & table & "]; " &
+                Exec(con, "CREATE TABLE [jet_alter] (" & String.Join(", ", defs) & "); INSERT INTO [jet_alter] SELECT " & String.Join(", ", cols) & " FROM [" & table & "]; " &
                      "DROP TABLE [" & table & "]; ALTER TABLE [jet_alter] RENAME TO [" & table & "]")
                 tr.Commit()
             End Using
