@@ -120,6 +120,7 @@ Partial Class frmClientFamily
         Me.Button2.Text = "Close"
         Me.Button2.UseVisualStyleBackColor = True
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ReadOnly = True
         Me.DataGridView1.Location = New System.Drawing.Point(20, 198)
         Me.DataGridView1.Name = "DataGridView1"

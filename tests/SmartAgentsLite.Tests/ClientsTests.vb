@@ -88,7 +88,7 @@ Public Class ClientsTests
         fam.txtAge.Text = "28"
         fam.Button1.PerformClick()
         Ui.Pump()
-        Assert.Equal(1, fam.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(x) Not x.IsNewRow))
+        Assert.Equal(1, fam.DataGridView1.Rows.Count)
         Dim med As New frmMedicalHistory
         med.Show()
         med.txtIllness.Text = "Asthma"
