@@ -24,11 +24,11 @@ Public Class frmOnlineFUPUpdate
     ''' </summary>
     Private Sub frmOnlineFUPUpdate_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
-            If File.Exists("C:\listview.txt") Then
-                Kill("C:\listview.txt")
+            If File.Exists(Application.StartupPath & "\listview.txt") Then
+                Kill(Application.StartupPath & "\listview.txt")
             End If
-            If File.Exists("C:\listview2.txt") Then
-                Kill("C:\listview2.txt")
+            If File.Exists(Application.StartupPath & "\listview2.txt") Then
+                Kill(Application.StartupPath & "\listview2.txt")
             End If
             If (File.Exists(Application.StartupPath & "\NewData.txt")) Then
                 Kill(Application.StartupPath & "\NewData.txt")
@@ -66,7 +66,7 @@ Public Class frmOnlineFUPUpdate
     Private Sub lopp()
         Dim sw As StreamWriter
         Try
-            sw = File.CreateText("c:\listview.txt")
+            sw = File.CreateText(Application.StartupPath & "\listview.txt")
             Dim ele As HtmlElementCollection = WebBrowser1.Document.GetElementsByTagName("td")
             For Each el As HtmlElement In ele
                 ' Through the browser's DOM, the class attribute is read by the name "className".
@@ -195,12 +195,12 @@ Public Class frmOnlineFUPUpdate
     End Sub
 
     ''' <summary>
-    ''' Turns the cell dump in C:\listview.txt into FUPDATES rows. It depends on the page's cell
+    ''' Turns the cell dump in StartupPath\listview.txt into FUPDATES rows. It depends on the page's cell
     ''' order: every ten lines form one record, in the column order that SchemaINI declares.
     ''' </summary>
     Private Sub FormatFile()
         Try
-            Dim objReader As New StreamReader("C:\listview.txt")
+            Dim objReader As New StreamReader(Application.StartupPath & "\listview.txt")
 
             'Then we assign the contents of that file into our string builder.
             Dim changeText As New StringBuilder(objReader.ReadToEnd())
@@ -218,7 +218,7 @@ Public Class frmOnlineFUPUpdate
             changeText.Remove(0, 9)
             changeText.Remove(0, 16)
 
-            Dim objWriter As New StreamWriter("C:\listview2.txt")
+            Dim objWriter As New StreamWriter(Application.StartupPath & "\listview2.txt")
             objWriter.Write(changeText)
             objWriter.Close()
 
@@ -227,7 +227,7 @@ Public Class frmOnlineFUPUpdate
         End Try
 
         Try
-            Dim reader As New IO.StreamReader("C:\listview2.txt")
+            Dim reader As New IO.StreamReader(Application.StartupPath & "\listview2.txt")
             While Not reader.EndOfStream
                 ' Ten slots match Col1 to Col10 in schema.ini. At end of file, ReadLine returns
                 ' Nothing, and Join writes that as an empty field.

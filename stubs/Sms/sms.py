@@ -11,6 +11,9 @@ from urllib.parse import parse_qs, urlsplit
 
 
 class Gateway(BaseHTTPRequestHandler):
+    def log_message(self, *args):
+        pass
+
     def do_GET(self):
         query = parse_qs(urlsplit(self.path).query)
         to, text = query.get("to", [""])[0], query.get("text", [""])[0]

@@ -104,28 +104,22 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8026/send?to={0}&text={1}")>  _
-        Public Property SMSGatewayURL() As String
+        Public ReadOnly Property SMSGatewayURL() As String
             Get
                 Return CType(Me("SMSGatewayURL"),String)
             End Get
-            Set
-                Me("SMSGatewayURL") = value
-            End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/nav.htm")>  _
-        Public Property NAVAddress() As String
+        Public ReadOnly Property NAVAddress() As String
             Get
                 Return CType(Me("NAVAddress"),String)
             End Get
-            Set
-                Me("NAVAddress") = value
-            End Set
         End Property
     End Class
 End Namespace
