@@ -57,12 +57,12 @@ Partial Class frmCustomers
         '
         Me.txtFile.Location = New System.Drawing.Point(80, 12)
         Me.txtFile.Name = "txtFile"
-        Me.txtFile.Size = New System.Drawing.Size(500, 20)
+        Me.txtFile.Size = New System.Drawing.Size(400, 20)
         Me.txtFile.TabIndex = 1
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(590, 10)
+        Me.Button1.Location = New System.Drawing.Point(490, 10)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(80, 24)
         Me.Button1.TabIndex = 2
@@ -71,7 +71,7 @@ Partial Class frmCustomers
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(680, 10)
+        Me.Button2.Location = New System.Drawing.Point(580, 10)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(80, 24)
         Me.Button2.TabIndex = 3
@@ -86,20 +86,20 @@ Partial Class frmCustomers
         Me.ListView1.View = System.Windows.Forms.View.Details
         Me.ListView1.Location = New System.Drawing.Point(12, 44)
         Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(760, 380)
+        Me.ListView1.Size = New System.Drawing.Size(656, 330)
         Me.ListView1.TabIndex = 4
         '
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(12, 442)
+        Me.Label2.Location = New System.Drawing.Point(12, 388)
         Me.Label2.Name = "Label2"
         Me.Label2.TabIndex = 5
         Me.Label2.Text = ""
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(652, 434)
+        Me.Button3.Location = New System.Drawing.Point(548, 380)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(120, 30)
         Me.Button3.TabIndex = 6
@@ -184,7 +184,7 @@ Partial Class frmCustomers
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(784, 476)
+        Me.ClientSize = New System.Drawing.Size(680, 420)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.ListView1)

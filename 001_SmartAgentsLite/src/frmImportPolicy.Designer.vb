@@ -43,12 +43,12 @@ Partial Class frmImportPolicy
         Me.WebBrowser1.MinimumSize = New System.Drawing.Size(20, 20)
         Me.WebBrowser1.Location = New System.Drawing.Point(0, 0)
         Me.WebBrowser1.Name = "WebBrowser1"
-        Me.WebBrowser1.Size = New System.Drawing.Size(784, 300)
+        Me.WebBrowser1.Size = New System.Drawing.Size(680, 170)
         Me.WebBrowser1.TabIndex = 0
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(12, 308)
+        Me.Button1.Location = New System.Drawing.Point(12, 178)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(110, 26)
         Me.Button1.TabIndex = 1
@@ -58,21 +58,21 @@ Partial Class frmImportPolicy
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(140, 314)
+        Me.Label1.Location = New System.Drawing.Point(130, 184)
         Me.Label1.Name = "Label1"
         Me.Label1.TabIndex = 2
         Me.Label1.Text = "Policy file"
         '
         'txtFile
         '
-        Me.txtFile.Location = New System.Drawing.Point(210, 311)
+        Me.txtFile.Location = New System.Drawing.Point(200, 181)
         Me.txtFile.Name = "txtFile"
-        Me.txtFile.Size = New System.Drawing.Size(380, 20)
+        Me.txtFile.Size = New System.Drawing.Size(290, 20)
         Me.txtFile.TabIndex = 3
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(600, 308)
+        Me.Button3.Location = New System.Drawing.Point(500, 178)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(80, 26)
         Me.Button3.TabIndex = 4
@@ -81,7 +81,7 @@ Partial Class frmImportPolicy
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(692, 308)
+        Me.Button2.Location = New System.Drawing.Point(588, 178)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(80, 26)
         Me.Button2.TabIndex = 5
@@ -94,14 +94,14 @@ Partial Class frmImportPolicy
         Me.ListView1.FullRowSelect = True
         Me.ListView1.GridLines = True
         Me.ListView1.View = System.Windows.Forms.View.Details
-        Me.ListView1.Location = New System.Drawing.Point(12, 342)
+        Me.ListView1.Location = New System.Drawing.Point(12, 212)
         Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(760, 180)
+        Me.ListView1.Size = New System.Drawing.Size(656, 150)
         Me.ListView1.TabIndex = 6
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(632, 530)
+        Me.Button4.Location = New System.Drawing.Point(528, 370)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(140, 30)
         Me.Button4.TabIndex = 7
@@ -146,7 +146,7 @@ Partial Class frmImportPolicy
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(784, 570)
+        Me.ClientSize = New System.Drawing.Size(680, 410)
         Me.Controls.Add(Me.Button4)
         Me.Controls.Add(Me.ListView1)
         Me.Controls.Add(Me.Button2)
