@@ -192,16 +192,16 @@ Partial Public Class frmCalc
             DS.Clear()
             da.Fill(DS, "Plans")
             objcon1.conL.Close()
-            cmbPremPlan_Name.DataSource = DS.Tables("Plans")
             cmbPremPlan_Name.DisplayMember = "Plan_Name"
+            cmbPremPlan_Name.DataSource = DS.Tables("Plans")
 
             If objcon3.conL.State = ConnectionState.Closed Then objcon3.conL.Open()
             Dim da1 As New OleDbDataAdapter("select * from Plans order by Plan_Name", objcon3.conL)
             DS1.Clear()
             da1.Fill(DS1, "Plans")
             objcon3.conL.Close()
-            cmbLSPlan_Name.DataSource = DS1.Tables("Plans")
             cmbLSPlan_Name.DisplayMember = "Plan_Name"
+            cmbLSPlan_Name.DataSource = DS1.Tables("Plans")
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

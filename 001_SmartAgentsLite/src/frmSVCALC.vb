@@ -16,8 +16,8 @@ Public Class frmSVCALC
             DS.Clear()
             da.Fill(DS, "Plans")
             objcon1.conL.Close()
-            cmbPlan_Name.DataSource = DS.Tables("Plans")
             cmbPlan_Name.DisplayMember = "Plan_Name"
+            cmbPlan_Name.DataSource = DS.Tables("Plans")
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

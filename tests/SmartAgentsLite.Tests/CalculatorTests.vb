@@ -63,6 +63,7 @@ Public Class CalculatorTests
     Public Sub MaturityTab_SumAssuredPlusBonusAndFinalBonusPerThousand()
         Ui.ResetDB()
         Dim f = OpenCalc()
+        f.TabControl1.SelectedTab = f.TabPage2
         ' 100000 + 100 x (48 x 20 + 30) = 199000
         f.txtMatuSA.Text = "100000"
         f.txtMatuPTerm.Text = "20"
@@ -84,6 +85,7 @@ Public Class CalculatorTests
     Public Sub LoanSurrenderTab_PaidUpSurrenderAndLoan()
         Ui.ResetDB()
         Dim f = OpenCalc()
+        f.TabControl1.SelectedTab = f.TabPage3
         ' Plan 14, term 20 (PPT 20), begun in February (CMJM50 bonus 48 x 5 = 240), 5 years paid:
         ' paid-up 5/20 x 100000 + 240 x 100 = 49000; SV factor 30 + 60 x 5/20 = 45% = 22050; loan 90% = 19845.
         f.cmbLSPlan_Name.Text = "Endowment Assurance"
