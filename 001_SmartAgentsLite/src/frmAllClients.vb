@@ -1,3 +1,7 @@
 Public Class frmAllClients
 
+    Public Sub New()
+        InitializeComponent()
+        Sql = "select * from Customers order by short_name"
+    End Sub
 End Class

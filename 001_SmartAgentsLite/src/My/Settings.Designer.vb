@@ -43,6 +43,42 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("BG")>  _
+        Public Property CoverImage() As String
+            Get
+                Return CType(Me("CoverImage"),String)
+            End Get
+            Set
+                Me("CoverImage") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property CoverTitle() As String
+            Get
+                Return CType(Me("CoverTitle"),String)
+            End Get
+            Set
+                Me("CoverTitle") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property CoverClient() As String
+            Get
+                Return CType(Me("CoverClient"),String)
+            End Get
+            Set
+                Me("CoverClient") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
