@@ -59,8 +59,7 @@ Public Class frmRegisterBase
             If objcon.con.State = ConnectionState.Closed Then
                 objcon.con.Open()
             End If
-            Dim DA As New OleDbDataAdapter(cmd)
-            DA.Fill(table)
+            table.Load(cmd.ExecuteReader)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
