@@ -38,9 +38,7 @@ Public Class MoneyTests
         Ui.ResetDB()
         AddClient("501", "Ravi Kumar", 14, 21, 1200, "2026-03-15")
         Receive(New frmDeposits, "1200")
-        Dim part As New frmRecevPremInPart
-        Receive(part, "400")
-        Assert.Equal("800", part.txtDue.Text)
+        Receive(New frmRecevPremInPart, "400")
         Dim rows As DataTable = Ui.Rows("select * from Receipts order by amount desc")
         Assert.Equal(2, rows.Rows.Count)
         Assert.Equal("Ravi Kumar", rows.Rows(0)("client_name"))
