@@ -123,3 +123,7 @@ INSERT INTO Descript VALUES ('Jeevan Anand', 'Sample description. An endowment p
 INSERT INTO Descript VALUES ('Jeevan Saral', 'Sample description. The premium is chosen as a monthly basic amount; the sum assured on death is 250 times the basic premium.');
 
 COMMIT;
+
+-- Transactions: receive premium, part premium (frmDeposits/frmRecevPremInPart.Button1, order of their eleven values)
+CREATE TABLE Receipts ([policy_no] TEXT(25), [client_name] TEXT(250), [plan] NUMBER, [mode] TEXT(10), [premium] NUMBER,
+  [fup] DATE, [rec_date] DATE, [amount] NUMBER, [due] NUMBER, [payment_type] TEXT(50), [cd_no] TEXT(50));
