@@ -46,6 +46,42 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("BG")>  _
+        Public Property CoverImage() As String
+            Get
+                Return CType(Me("CoverImage"),String)
+            End Get
+            Set
+                Me("CoverImage") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property CoverTitle() As String
+            Get
+                Return CType(Me("CoverTitle"),String)
+            End Get
+            Set
+                Me("CoverTitle") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property CoverClient() As String
+            Get
+                Return CType(Me("CoverClient"),String)
+            End Get
+            Set
+                Me("CoverClient") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1")>  _
         Public Property SmtpServer() As String
             Get
