@@ -36,6 +36,11 @@ Public Class ClientsTests
         Assert.Contains("Record Inserted Successfully ...", Ui.Boxes)
         Assert.Equal("", f.txtPolicy_No.Text)
         f.Close()
+        ' The All Customer Register lists the saved client.
+        Dim reg As New frmAllClients
+        reg.Show()
+        Assert.Equal("123456789", reg.DataGridView1.Rows(0).Cells("policy_no").Value)
+        reg.Close()
     End Sub
 
     <Fact>
