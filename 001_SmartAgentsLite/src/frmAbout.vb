@@ -1,7 +1,7 @@
 Public Class frmAbout
 
     Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        lblProduct.Text = My.Application.Info.ProductName
+        lblProduct.Text = frmMain.Text
         lblVersion.Text = "Version " & My.Application.Info.Version.ToString
         lblVendor.Text = frmMain.ToolStripStatusLabel1.Text
     End Sub

@@ -1,7 +1,7 @@
 Public Class frmDBBackup
 
     Private Sub frmDBBackup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        txtPath.Text = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\clientDB_" & Format(Today, "yyyyMMdd") & ".mdb"
+        txtPath.Text = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "clientDB_" & Format(Today, "yyyyMMdd") & ".mdb")
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
