@@ -35,24 +35,24 @@ Partial Public Class frmMultiPlan
     Friend WithEvents txtBasic As System.Windows.Forms.TextBox
     Friend WithEvents lbl165 As System.Windows.Forms.Label
 
-    Private Sub dtpDOB_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpDOB_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpDOB.TextChanged
         ' Only calendar years are compared, so a client whose birthday has not yet come this year
         ' is counted one year older.
         txtAge.Text = Today.Year - dtpDOB.Value.Year
         txtLSMonth.Text = dtpCDate.Value.Month
     End Sub
 
-    Private Sub txtAge_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtAge_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAge.TextChanged
         If txtAge.Text = "" Then Exit Sub
         Faktors()
     End Sub
 
-    Private Sub txtTerm_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtTerm_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTerm.TextChanged
         PlanPPT()
         If txtAge.Text = "" Then Exit Sub
     End Sub
 
-    Private Sub cmbPlan_Name_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbPlan_Name_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPlan_Name.TextChanged
         If cmbPlan_Name.Text = "Jeevan Saral" Then
             lbl165.Visible = True
             txtBasic.Visible = True
@@ -89,7 +89,7 @@ Partial Public Class frmMultiPlan
         PlanPPT()
     End Sub
 
-    Private Sub frmMultiPlan_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmMultiPlan_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Button1.Enabled = False
         lbl165.Visible = False
         txtBasic.Visible = False
@@ -102,7 +102,7 @@ Partial Public Class frmMultiPlan
     ''' The client is saved first and the summary is built second. Each step has its own handler, so
     ''' a failed insert still shows its message and then goes on to the summary.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
             If objconcx.con.State = ConnectionState.Closed Then objconcx.con.Open()
             ' Values are positional, so the eight parameters must follow the column order of
@@ -138,11 +138,11 @@ Partial Public Class frmMultiPlan
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Close()
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
         txtCName.Text = ""
         dtpDOB.Text = Today
@@ -167,11 +167,11 @@ Partial Public Class frmMultiPlan
         Button3.Enabled = False
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         frmMultiplePlanPresentationReport.Show()
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         ' TextBox1 counts the plans added to this quotation, one per click.
         TextBox1.Text = CDbl(TextBox1.Text) + 1
         If cmbPlan_Name.Text = "Jeevan Saral" Then
@@ -268,11 +268,11 @@ Partial Public Class frmMultiPlan
 
     End Sub
 
-    Private Sub dtpCDate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpCDate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpCDate.TextChanged
         txtLSMonth.Text = dtpCDate.Value.Month
     End Sub
 
-    Private Sub txtBasic_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBasic_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBasic.TextChanged
         If txtBasic.Text = "" Then Exit Sub
         ' Sum assured is derived as basic times 250. For example, a basic of 2000 sets txtSA to
         ' 500000.

@@ -959,28 +959,567 @@ Partial Public Class frmMultiPlan
         End If
     End Sub
 
+    Dim objcon4 As New ClassLIC
+    Dim cmd4 As New OleDbCommand
+    Dim objcon5 As New ClassCon
+    Dim cmd5 As New OleDbCommand
+
+    ''' <summary>
+    ''' Empties mpTemp, so that the year rows of a new quotation are not summed with older ones.
+    ''' </summary>
     Private Sub ClearDB()
+        Try
+            If objcon5.con.State = ConnectionState.Closed Then objcon5.con.Open()
+            cmd5 = New OleDbCommand("DELETE FROM mpTemp", objcon5.con)
+            cmd5.ExecuteNonQuery()
+            objcon5.con.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
+
+    ''' <summary>
+    ''' Drops mpRecords, so that "Create Now" can make it again with SELECT ... INTO.
+    ''' </summary>
     Private Sub DelDB()
+        Try
+            If IsExistingTable(Application.StartupPath & "\clientDB.mdb", "mpRecords") Then
+                If objcon5.con.State = ConnectionState.Closed Then objcon5.con.Open()
+                cmd5 = New OleDbCommand("Drop Table mpRecords", objcon5.con)
+                cmd5.ExecuteNonQuery()
+                objcon5.con.Close()
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
+
+    ''' <summary>
+    ''' The next quotation number: one above the highest number saved in mpClients or mpQuotations.
+    ''' </summary>
     Private Sub QuotNo()
+        Try
+            If objcon5.con.State = ConnectionState.Closed Then objcon5.con.Open()
+            cmd5 = New OleDbCommand("select QuotationNo from mpClients union select QuotationNo from mpQuotations", objcon5.con)
+            Dim dr5 As OleDbDataReader = cmd5.ExecuteReader
+            txtQuot.Text = 0
+            While dr5.Read
+                If Val(dr5.Item("QuotationNo") & "") > Val(txtQuot.Text) Then txtQuot.Text = Val(dr5.Item("QuotationNo") & "")
+            End While
+            dr5.Close()
+            objcon5.con.Close()
+            txtQuotNo.Text = Val(txtQuot.Text) + 1
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
+
+    ''' <summary>
+    ''' Reads the plan's yearly premium per thousand for the entry age and term, with its yearly and
+    ''' half-yearly rebates in percent. With no matching row the boxes keep what they held.
+    ''' </summary>
     Private Sub Faktors()
+        Try
+            If objcon4.conL.State = ConnectionState.Closed Then objcon4.conL.Open()
+            cmd4 = New OleDbCommand("select * from PremiumRates where (Plan_No=? and Age=? and Term=?)", objcon4.conL)
+            cmd4.Parameters.AddWithValue("?", cmbPlan_No.Text)
+            cmd4.Parameters.AddWithValue("?", txtAge.Text)
+            cmd4.Parameters.AddWithValue("?", txtTerm.Text)
+            Dim dr4 As OleDbDataReader = cmd4.ExecuteReader
+            If dr4.Read Then
+                txtMainFactors.Text = dr4.Item("Factors")
+                txtYRebate.Text = dr4.Item("Y_Rebate")
+                txtHyRebate.Text = dr4.Item("HY_Rebate")
+            End If
+            dr4.Close()
+            objcon4.conL.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
+
+    ''' <summary>
+    ''' Sets txtAccidentFigure from the plan number, as frmNewClient does: one unit per thousand of
+    ''' sum assured, 0, or the tabled rate per thousand of Acc_162, Acc_168 and Acc_169. A plan not
+    ''' listed keeps the previous figure.
+    ''' </summary>
     Private Sub AccidentBenefit()
+        Select Case cmbPlan_No.Text
+            Case "2", "5", "14", "48", "75", "88", "90", "93", "103", "106", "107", "108", "114", "133", "136", "160", "165", "178", "179", "180", "181"
+                txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
+            Case "89"
+                txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000 + 100
+            Case "41", "43", "50", "91", "102", "147", "148", "149", "159", "164", "167", "171", "175", "177", "183", "184", "185", "186"
+                txtAccidentFigure.Text = 0
+            Case "162", "168", "169"
+                Try
+                    If objcon4.conL.State = ConnectionState.Closed Then objcon4.conL.Open()
+                    cmd4 = New OleDbCommand("select Rates from Acc_" & cmbPlan_No.Text & " where (Term=? and PPT=?)", objcon4.conL)
+                    cmd4.Parameters.AddWithValue("@Term", txtTerm.Text)
+                    cmd4.Parameters.AddWithValue("@PPT", cmbPPT.Text)
+                    Dim dr4 As OleDbDataReader = cmd4.ExecuteReader
+                    If dr4.Read Then
+                        If IsDBNull(dr4("Rates")) Then txtAccidentFigure.Text = 0 Else txtAccidentFigure.Text = dr4("Rates") * (CDbl(txtSA.Text) / 1000)
+                    End If
+                    dr4.Close()
+                    objcon4.conL.Close()
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                End Try
+        End Select
     End Sub
+
+    ''' <summary>
+    ''' Writes the large-sum rebate for the chosen plan into txtB, as frmPresentation does.
+    ''' </summary>
     Private Sub LargeSum()
+        Dim sumAssured As Integer = CInt(txtSA.Text)
+        Dim planNo As Integer = CInt(cmbPlan_No.Text)
+        If planNo = 2 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 2 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 2 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 5 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 5 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 5 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 14 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 14 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 14 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 43 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 0
+        ElseIf planNo = 43 And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) <= 2000000 Then
+            txtB.Text = 1
+        ElseIf planNo = 43 And CDbl(txtSA.Text) >= 2000000 And CDbl(txtSA.Text) <= 5000000 Then
+            txtB.Text = 1.5
+        ElseIf planNo = 43 And CDbl(txtSA.Text) >= 5000000 Then
+            txtB.Text = 2
+        ElseIf planNo = 48 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 48 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 48 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 75 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 75 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 75 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 88 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 88 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 88 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 89 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 89 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 89 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 90 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 90 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 90 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 91 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 91 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 91 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 93 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 93 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 93 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 102 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 102 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 102 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 103 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 103 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 103 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 106 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 106 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 106 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 107 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 107 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 107 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 108 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 108 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 108 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 114 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 2
+        ElseIf planNo = 114 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 2
+        ElseIf planNo = 114 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 133 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 133 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 133 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 2
+        ElseIf planNo = 136 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 136 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) < 100000 Then
+            txtB.Text = 0
+        ElseIf planNo = 136 And CDbl(txtSA.Text) >= 100000 And CDbl(txtSA.Text) <= 249999 Then
+            txtB.Text = 1
+        ElseIf planNo = 136 And CDbl(txtSA.Text) >= 250000 And CDbl(txtSA.Text) <= 499999 Then
+            txtB.Text = 2
+        ElseIf planNo = 136 And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) <= 1999999 Then
+            txtB.Text = 3
+        ElseIf planNo = 136 And CDbl(txtSA.Text) >= 2000000 And CDbl(txtSA.Text) <= 4999999 Then
+            txtB.Text = 4
+        ElseIf planNo = 136 And CDbl(txtSA.Text) >= 5000000 Then
+            txtB.Text = 5
+        ElseIf planNo = 140 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 140 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 0
+        ElseIf planNo = 140 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 0
+        ElseIf planNo = 147 And CDbl(txtSA.Text) >= 500000 Then
+            txtB.Text = 8
+        ElseIf planNo = 147 And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) <= 499999 Then
+            txtB.Text = 7
+        ElseIf planNo = 147 And CDbl(txtSA.Text) >= 100000 And CDbl(txtSA.Text) <= 199999 Then
+            txtB.Text = 6
+        ElseIf planNo = 147 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 0
+        ElseIf planNo = 148 And CDbl(txtSA.Text) >= 500000 Then
+            txtB.Text = 8
+        ElseIf planNo = 148 And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) <= 499999 Then
+            txtB.Text = 7
+        ElseIf planNo = 148 And CDbl(txtSA.Text) >= 100000 And CDbl(txtSA.Text) <= 199999 Then
+            txtB.Text = 6
+        ElseIf planNo = 148 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 0
+        ElseIf planNo = 149 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 0
+        ElseIf planNo = 149 And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 1
+        ElseIf planNo = 149 And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 1.5
+        ElseIf planNo = 149 And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 1.75
+        ElseIf planNo = 152 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 0
+        ElseIf planNo = 152 And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 0.2
+        ElseIf planNo = 152 And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 0.4
+        ElseIf planNo = 152 And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 0.5
+        ElseIf planNo = 159 And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 159 And CDbl(txtSA.Text) >= 200000 Then
+            txtB.Text = 1
+        ElseIf planNo = 160 And CDbl(txtSA.Text) < 100000 Then
+            txtB.Text = 0
+        ElseIf planNo = 160 And CDbl(txtSA.Text) >= 100000 And CDbl(txtSA.Text) <= 199999 Then
+            txtB.Text = 1
+        ElseIf planNo = 160 And CDbl(txtSA.Text) >= 200000 Then
+            txtB.Text = 2
+        ElseIf planNo = 162 And CDbl(txtSA.Text) < 5000000 Then
+            txtB.Text = 0
+        ElseIf planNo = 162 And CDbl(txtSA.Text) >= 5000000 Then
+            txtB.Text = 0.5
+        ElseIf planNo = 164 And CDbl(txtSA.Text) > 0 Then
+            txtB.Text = 0
+        ElseIf planNo = 165 And CDbl(txtSA.Text) > 0 Then
+            txtB.Text = 0
+        ElseIf planNo = 167 And CDbl(txtSA.Text) < 5000000 Then
+            txtB.Text = 0
+        ElseIf planNo = 167 And CDbl(txtSA.Text) > 5000000 Then
+            txtB.Text = 0.5
+        ElseIf planNo = 168 And CDbl(txtSA.Text) <= 105000 Then
+            txtB.Text = 0
+        ElseIf planNo = 168 And CDbl(txtSA.Text) >= 105000 Then
+            txtB.Text = 2
+        ElseIf planNo = 169 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 0
+        ElseIf planNo = 169 And CDbl(txtSA.Text) >= 105000 And CDbl(txtSA.Text) <= 300000 Then
+            txtB.Text = 1
+        ElseIf planNo = 169 And CDbl(txtSA.Text) >= 305000 Then
+            txtB.Text = 2
+        ElseIf planNo = 174 And CDbl(txtSA.Text) <= 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 174 And CDbl(txtSA.Text) >= 50001 And CDbl(txtSA.Text) <= 100000 Then
+            txtB.Text = 1
+        ElseIf planNo = 174 And CDbl(txtSA.Text) >= 100001 Then
+            txtB.Text = 1.5
+        ElseIf planNo = 175 And CDbl(txtSA.Text) < 50000 Then
+            txtB.Text = 0
+        ElseIf planNo = 175 And CDbl(txtSA.Text) >= 50000 And CDbl(txtSA.Text) <= 99999 Then
+            txtB.Text = 5
+        ElseIf planNo = 175 And CDbl(txtSA.Text) >= 100000 And CDbl(txtSA.Text) <= 199999 Then
+            txtB.Text = 7
+        ElseIf planNo = 175 And CDbl(txtSA.Text) >= 200000 Then
+            txtB.Text = 8
+        ElseIf planNo = 177 And CDbl(txtSA.Text) >= 0 Then
+            txtB.Text = 0
+        ElseIf planNo = 178 And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 178 And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) <= 499999 Then
+            txtB.Text = 1.25
+        ElseIf planNo = 178 And CDbl(txtSA.Text) >= 500000 Then
+            txtB.Text = 2.25
+        ElseIf planNo = 179 And CDbl(txtSA.Text) < 100000 Then
+            txtB.Text = 0
+        ElseIf planNo = 179 And CDbl(txtSA.Text) >= 100000 And CDbl(txtSA.Text) <= 199999 Then
+            txtB.Text = 5
+        ElseIf planNo = 179 And CDbl(txtSA.Text) >= 200000 Then
+            txtB.Text = 7.5
+        ElseIf planNo = 180 And CDbl(txtSA.Text) >= 0 Then
+            txtB.Text = 0
+        ElseIf planNo = 181 And CDbl(txtSA.Text) >= 0 Then
+            txtB.Text = 0
+        ElseIf planNo = 183 And CDbl(txtSA.Text) >= 0 Then
+            txtB.Text = 0
+        ElseIf planNo = 184 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 0
+        ElseIf planNo = 184 And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) <= 499999 Then
+            txtB.Text = 1.5
+        ElseIf planNo = 184 And CDbl(txtSA.Text) >= 500000 Then
+            txtB.Text = 2
+        ElseIf planNo = 185 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 0
+        ElseIf planNo = 185 And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) <= 499999 Then
+            txtB.Text = 1.5
+        ElseIf planNo = 185 And CDbl(txtSA.Text) >= 500000 Then
+            txtB.Text = 2
+        ElseIf planNo = 807 And CDbl(txtSA.Text) < 199999 Then
+            txtB.Text = 0
+        ElseIf planNo = 807 And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) <= 499999 Then
+            txtB.Text = 2
+        ElseIf planNo = 807 And CDbl(txtSA.Text) >= 500000 Then
+            txtB.Text = 3
+        ElseIf planNo = 807 And CDbl(txtSA.Text) < 199999 And CDbl(cmbPPT.Text) = 1 Then
+            txtB.Text = 0
+        ElseIf planNo = 807 And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) <= 499999 And CDbl(cmbPPT.Text) = 1 Then
+            txtB.Text = 4
+        ElseIf planNo = 807 And CDbl(txtSA.Text) >= 500000 And CDbl(cmbPPT.Text) = 1 Then
+            txtB.Text = 6
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "1st" And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 7.5
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 3.75
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 10
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 5
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 12.5
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 6.25
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 15
+        ElseIf planNo = 186 And cmbPPT.Text = 3 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 7.5
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "1st" And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 7.5
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 2.5
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 10
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 3.3
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 12.5
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 4.15
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 15
+        ElseIf planNo = 186 And cmbPPT.Text = 4 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 5
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "1st" And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) < 200000 Then
+            txtB.Text = 0
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 7.5
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 200000 And CDbl(txtSA.Text) < 300000 Then
+            txtB.Text = 1.85
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 10
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 300000 And CDbl(txtSA.Text) < 500000 Then
+            txtB.Text = 2.5
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 12.5
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 500000 And CDbl(txtSA.Text) < 1000000 Then
+            txtB.Text = 3.1
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "1st" And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 15
+        ElseIf planNo = 186 And cmbPPT.Text = 5 And cmbYer.Text = "Sub" And CDbl(txtSA.Text) >= 1000000 Then
+            txtB.Text = 3.75
+        End If
     End Sub
+
+    ''' <summary>
+    ''' Builds txtPremium for the mode from the factor, rebates, txtB and the accident figure, as
+    ''' frmPresentation does.
+    ''' </summary>
     Private Sub Premium_Calc()
+        Dim Y_Before, YF, MF, Prem_B4, Sum_Assured, SA_Y, Prem As Double
+        If cmbMode.Text = "Yearly" Then
+            Y_Before = CDbl(Me.txtMainFactors.Text) * CDbl(Me.txtYRebate.Text) / 100
+            YF = CDbl(Me.txtMainFactors.Text) - Y_Before
+            Prem_B4 = YF - CDbl(Me.txtB.Text)
+            Sum_Assured = CDbl(Me.txtSA.Text) / 1000
+            Prem = Prem_B4 * Sum_Assured + CDbl(Me.txtAccidentFigure.Text)
+            Me.txtPremium.Text = CLng(Prem)
+        ElseIf cmbMode.Text = "Half-Yearly" Then
+            Y_Before = CDbl(Me.txtMainFactors.Text) * CDbl(Me.txtHyRebate.Text) / 100
+            YF = CDbl(Me.txtMainFactors.Text) - Y_Before
+            Prem_B4 = YF - CDbl(Me.txtB.Text)
+            Sum_Assured = CDbl(Me.txtSA.Text) / 1000
+            Prem = (Prem_B4 * Sum_Assured + CDbl(Me.txtAccidentFigure.Text)) / 2
+            Me.txtPremium.Text = CLng(Prem)
+        ElseIf cmbMode.Text = "Quarterly" Then
+            Prem_B4 = CDbl(Me.txtMainFactors.Text) - CDbl(Me.txtB.Text)
+            Sum_Assured = CDbl(Me.txtSA.Text) / 1000
+            Prem = (Prem_B4 * Sum_Assured + CDbl(Me.txtAccidentFigure.Text)) / 4
+            Me.txtPremium.Text = CLng(Prem)
+        ElseIf cmbMode.Text = "Monthly" Then
+            Prem_B4 = CDbl(Me.txtMainFactors.Text) - CDbl(Me.txtB.Text)
+            SA_Y = CDbl(Me.txtSA.Text) / 1000
+            YF = Prem_B4 * SA_Y + CDbl(Me.txtAccidentFigure.Text)
+            MF = (YF * 5 / 100) + YF
+            Prem = MF / 12
+            Me.txtPremium.Text = CLng(Prem)
+        ElseIf cmbMode.Text = "SSS" Then
+            Prem_B4 = CDbl(Me.txtMainFactors.Text) - CDbl(Me.txtB.Text)
+            Sum_Assured = CDbl(Me.txtSA.Text) / 1000
+            Prem = (Prem_B4 * Sum_Assured + CDbl(Me.txtAccidentFigure.Text)) / 12
+            Me.txtPremium.Text = CLng(Prem)
+        ElseIf cmbMode.Text = "Single" Then
+            Prem_B4 = CDbl(Me.txtMainFactors.Text) - CDbl(Me.txtB.Text)
+            Sum_Assured = CDbl(Me.txtSA.Text) / 1000
+            Prem = Prem_B4 * Sum_Assured + CDbl(Me.txtAccidentFigure.Text)
+            Me.txtPremium.Text = CLng(Prem)
+        End If
     End Sub
+
+    ''' <summary>
+    ''' One row in the grid for the plan just added to the quotation.
+    ''' </summary>
     Private Sub AddingDataRow()
+        DataGridView1.Rows.Add(cmbPlan_Name.Text, cmbPlan_No.Text, txtTerm.Text, cmbPPT.Text, txtSA.Text, cmbMode.Text, txtPremium.Text, dtpCDate.Text, txtBonRate.Text, txtTaxRate.Text)
     End Sub
+
+    ''' <summary>
+    ''' The premium paying term of the plan for the chosen term, from PlanTerms.
+    ''' </summary>
     Private Sub PlanPPT()
+        Try
+            If objcon4.conL.State = ConnectionState.Closed Then objcon4.conL.Open()
+            cmd4 = New OleDbCommand("select PPT from PlanTerms where (Plan_No=? and Term=?)", objcon4.conL)
+            cmd4.Parameters.AddWithValue("?", cmbPlan_No.Text)
+            cmd4.Parameters.AddWithValue("?", txtTerm.Text)
+            Dim dr4 As OleDbDataReader = cmd4.ExecuteReader
+            If dr4.Read Then cmbPPT.Text = dr4.Item("PPT")
+            dr4.Close()
+            objcon4.conL.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
+
+    ''' <summary>
+    ''' The plan's limits and rebates from Plans into the Calculas boxes.
+    ''' </summary>
     Private Sub Loader()
+        Try
+            If objcon4.conL.State = ConnectionState.Closed Then objcon4.conL.Open()
+            cmd4 = New OleDbCommand("select * from Plans where Plan_No=?", objcon4.conL)
+            cmd4.Parameters.AddWithValue("?", cmbPlan_No.Text)
+            Dim dr4 As OleDbDataReader = cmd4.ExecuteReader
+            If dr4.Read Then
+                txtMinAge.Text = dr4.Item("Min_Age")
+                txtMaxAge.Text = dr4.Item("Max_Age")
+                txtMinTerm.Text = dr4.Item("Min_Term")
+                txtMaxTerm.Text = dr4.Item("Max_Term")
+                txtAccident.Text = dr4.Item("Accident")
+                txtLsa50.Text = dr4.Item("LSA_50")
+                txtLsa100.Text = dr4.Item("LSA_100")
+                txtLsa1000.Text = dr4.Item("LSA_1000")
+            End If
+            dr4.Close()
+            objcon4.conL.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
+
+    ''' <summary>
+    ''' The plan's terms from PlanTerms become the choices of txtTerm.
+    ''' </summary>
     Private Sub PlanTerms()
+        Try
+            If objcon4.conL.State = ConnectionState.Closed Then objcon4.conL.Open()
+            cmd4 = New OleDbCommand("select Term from PlanTerms where Plan_No=? order by Term", objcon4.conL)
+            cmd4.Parameters.AddWithValue("?", cmbPlan_No.Text)
+            Dim dr4 As OleDbDataReader = cmd4.ExecuteReader
+            txtTerm.Items.Clear()
+            While dr4.Read
+                txtTerm.Items.Add(dr4.Item("Term"))
+            End While
+            dr4.Close()
+            objcon4.conL.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
+
+    ''' <summary>
+    ''' The plans of the Plans table, by name, become the choices of cmbPlan_Name.
+    ''' </summary>
     Private Sub ComboPlanName()
+        Try
+            If objcon4.conL.State = ConnectionState.Closed Then objcon4.conL.Open()
+            Dim da As New OleDbDataAdapter("select * from Plans order by Plan_Name", objcon4.conL)
+            Dim DS As New DataSet
+            da.Fill(DS, "Plans")
+            objcon4.conL.Close()
+            cmbPlan_Name.DataSource = DS.Tables("Plans")
+            cmbPlan_Name.DisplayMember = "Plan_Name"
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 End Class
