@@ -35,7 +35,8 @@ Partial Public Class frmMultiPlan
     Friend WithEvents txtBasic As System.Windows.Forms.TextBox
     Friend WithEvents lbl165 As System.Windows.Forms.Label
 
-    Private Sub dtpDOB_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpDOB.TextChanged
+    ' Joined to ValueChanged: .NET raises it together with TextChanged, Mono's picker raises only it.
+    Private Sub dtpDOB_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpDOB.ValueChanged
         ' Only calendar years are compared, so a client whose birthday has not yet come this year
         ' is counted one year older.
         txtAge.Text = Today.Year - dtpDOB.Value.Year
@@ -268,7 +269,7 @@ Partial Public Class frmMultiPlan
 
     End Sub
 
-    Private Sub dtpCDate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpCDate.TextChanged
+    Private Sub dtpCDate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpCDate.ValueChanged
         txtLSMonth.Text = dtpCDate.Value.Month
     End Sub
 
