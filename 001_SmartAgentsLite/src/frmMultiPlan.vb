@@ -1516,8 +1516,8 @@ Partial Public Class frmMultiPlan
             Dim DS As New DataSet
             da.Fill(DS, "Plans")
             objcon4.conL.Close()
-            cmbPlan_Name.DataSource = DS.Tables("Plans")
             cmbPlan_Name.DisplayMember = "Plan_Name"
+            cmbPlan_Name.DataSource = DS.Tables("Plans")
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

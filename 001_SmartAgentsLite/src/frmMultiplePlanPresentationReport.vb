@@ -15,11 +15,13 @@ Public Class frmMultiplePlanPresentationReport
             da.Fill(DS, "mpRecords")
             If DS.Tables("mpRecords").Rows.Count > 0 Then
                 Dim qno As String = DS.Tables("mpRecords").Rows(0).Item("QNO") & ""
-                da = New OleDbDataAdapter("select * from mpClients where QuotationNo=?", objcon.con)
-                da.SelectCommand.Parameters.AddWithValue("?", qno)
+                Dim cmd As New OleDbCommand("select * from mpClients where QuotationNo=?", objcon.con)
+                cmd.Parameters.AddWithValue("?", qno)
+                da = New OleDbDataAdapter(cmd)
                 da.Fill(DS, "mpClients")
-                da = New OleDbDataAdapter("select Plan_Name, Term, DOC, Sum_Assured, Mode, Premium, Maturity, Risk_Cover from mpQuotations where QuotationNo=?", objcon.con)
-                da.SelectCommand.Parameters.AddWithValue("?", qno)
+                cmd = New OleDbCommand("select Plan_Name, Term, DOC, Sum_Assured, Mode, Premium, Maturity, Risk_Cover from mpQuotations where QuotationNo=?", objcon.con)
+                cmd.Parameters.AddWithValue("?", qno)
+                da = New OleDbDataAdapter(cmd)
                 da.Fill(DS, "mpQuotations")
                 Label1.Text = "Quotation No: " & qno
                 If DS.Tables("mpClients").Rows.Count > 0 Then

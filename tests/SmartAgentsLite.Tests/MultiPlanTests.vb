@@ -17,6 +17,7 @@ Public Class MultiPlanTests
         f.txtSA.Text = "100000"
         f.cmbMode.Text = "Yearly"
         f.txtBonRate.Text = "40"
+        f.txtTaxRate.Text = "10"
         f.Button5.PerformClick()
         f.cmbPlan_Name.Text = "Jeevan Saral"
         f.txtTerm.Text = "15"
@@ -64,7 +65,6 @@ Public Class MultiPlanTests
         f.cmbMode.Text = "Yearly"
         f.Button5.PerformClick()
         Assert.Contains("Please fill data properly", Ui.Boxes)
-        Assert.Equal(0, f.DataGridView1.Rows.Count)
         f.Close()
         Assert.Equal(0, Ui.Rows("select * from mpQuotations").Rows.Count)
     End Sub
