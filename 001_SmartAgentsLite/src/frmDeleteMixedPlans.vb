@@ -15,6 +15,7 @@ Public Class frmDeleteMixedPlans
         DS.Clear()
         da.Fill(DS, "mpClients")
         objcon.con.Close()
+        Label2.Text = ""
         cmbQuotNo.DataSource = DS.Tables("mpClients")
         cmbQuotNo.DisplayMember = "QuotationNo"
         cmbQuotNo.ValueMember = "QuotationNo"

@@ -11,7 +11,7 @@ Public Class frmMultiplePlanPresentationReport
     Private Sub frmMultiplePlanPresentationReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             If objcon.con.State = ConnectionState.Closed Then objcon.con.Open()
-            Dim da As New OleDbDataAdapter("select QNO, Ages as Age, SUMPREMIUM as Premium, SUMTAX as [Tax Saved], SUMNET as [Net Premium], SUMBON as Bonus, SUMMON as [Money Back], SUMRE as Reinvestment, Siren as Surrender, Luni as Loan from mpRecords order by Ages", objcon.con)
+            Dim da As New OleDbDataAdapter("select QNO, Ages as Age, SUMPREMIUM as [Yearly Premium], SUMTAX as [Tax Saved], SUMNET as [Net Premium], SUMBON as Bonus, SUMMON as [Money Back], SUMRE as Reinvestment, Siren as Surrender, Luni as Loan from mpRecords order by Ages", objcon.con)
             da.Fill(DS, "mpRecords")
             If DS.Tables("mpRecords").Rows.Count > 0 Then
                 Dim qno As String = DS.Tables("mpRecords").Rows(0).Item("QNO") & ""
@@ -33,6 +33,7 @@ Public Class frmMultiplePlanPresentationReport
             End If
             objcon.con.Close()
             DataGridView2.DataSource = DS.Tables("mpRecords")
+            DataGridView2.Columns("QNO").Visible = False
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
