@@ -266,6 +266,8 @@ Partial Public Class frmMultiPlan
         txtPremium.Text = 0
         txtBonRate.Text = 0
         txtTaxRate.Text = 0
+        ' Loops starts a plan's reinvestment fund only from 0, so the next plan must not inherit this one's.
+        txtReinvestment.Text = 0
 
     End Sub
 

@@ -1487,7 +1487,8 @@ Partial Public Class frmMultiPlan
     End Sub
 
     ''' <summary>
-    ''' The plan's terms from PlanTerms become the choices of txtTerm.
+    ''' The plan's terms from PlanTerms become the choices of txtTerm, after the 0 that stands for
+    ''' no term (as in the designer's list; Load and "Calculate /Add New" set it).
     ''' </summary>
     Private Sub PlanTerms()
         Try
@@ -1496,6 +1497,7 @@ Partial Public Class frmMultiPlan
             cmd4.Parameters.AddWithValue("?", cmbPlan_No.Text)
             Dim dr4 As OleDbDataReader = cmd4.ExecuteReader
             txtTerm.Items.Clear()
+            txtTerm.Items.Add(0)
             While dr4.Read
                 txtTerm.Items.Add(dr4.Item("Term"))
             End While

@@ -99,4 +99,27 @@ Public Class MultiPlanTests
         Assert.Equal(0, Ui.Rows("select * from mpQuotations").Rows.Count)
         Assert.Equal(0, Ui.Rows("select * from mpRecords").Rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub SecondMoneyBackPlanStartsItsOwnReinvestment()
+        Ui.ResetDB()
+        Dim f As New frmMultiPlan
+        f.Show()
+        Ui.Pump()
+        f.Button3.PerformClick()
+        f.txtAge.Text = "30"
+        For n As Integer = 1 To 2
+            f.cmbPlan_Name.Text = "Money Back 20 Years"
+            f.txtTerm.Text = "20"
+            f.txtSA.Text = "100000"
+            f.cmbMode.Text = "Yearly"
+            f.txtBonRate.Text = "0"
+            f.txtTaxRate.Text = "0"
+            f.Button5.PerformClick()
+        Next
+        f.Button1.PerformClick()
+        f.Close()
+        ' Each plan's 20000 paid in year 10 grows at 8% for five years: 29386.56.
+        Assert.Equal(2 * 29386.56, CDbl(Ui.Rows("select SUMRE from mpRecords where Ages=40").Rows(0)(0)), 2)
+    End Sub
 End Class
