@@ -17,8 +17,8 @@ CREATE TABLE Mosey ([Code] TEXT(255), [Compare] TEXT(255));
 CREATE TABLE insta ([date] TEXT(50));
 
 -- Clients. Customers: column order of frmOnlineFUPUpdate.InsertPolicy's INSERT ... VALUES (36 values).
-CREATE TABLE Customers ([policy_type] TEXT(10), [branch] TEXT(10), [policy_no] TEXT(25), [client_name] TEXT(250),
-  [short_name] TEXT(250), [status] NUMBER, [doc] DATE, [plan] NUMBER, [term] NUMBER, [ppt] NUMBER,
+CREATE TABLE Customers ([policy_type] TEXT(10), [branch] TEXT(10), [policy_no] TEXT(25), [short_name] TEXT(250),
+  [initial] TEXT(10), [status] NUMBER, [doc] DATE, [plan] NUMBER, [term] NUMBER, [ppt] NUMBER,
   [sum_assured] NUMBER, [mode] TEXT(10), [instl_prem] NUMBER, [birth_date] DATE, [fup] DATE, [age] NUMBER,
   [age_proof] TEXT(10), [sex] TEXT(10), [medical_code] TEXT(10), [nominee_reln] TEXT(10),
   [address1] TEXT(250), [address2] TEXT(250), [address3] TEXT(250), [address4] TEXT(250), [pin] TEXT(10),

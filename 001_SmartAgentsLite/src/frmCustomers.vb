@@ -56,9 +56,8 @@ Public Class frmCustomers
                 Else
                     ' Every Customers column in table order; the columns the CD does not give get the
                     ' same placeholders as frmOnlineFUPUpdate.InsertPolicy.
-                    cmd = New OleDbCommand("INSERT INTO Customers VALUES ('O','---',?,?,?,21,?,?,?,?,?,?,?,?,?,'00','S','-','S','S',?,'Edit Address','Edit Address','Edit Address','-',?,'---','---','-','-',?,?,'-','-','-','-')", objcon.con)
+                    cmd = New OleDbCommand("INSERT INTO Customers VALUES ('O','---',?,?,'---',21,?,?,?,?,?,?,?,?,?,'00','S','-','S','S',?,'Edit Address','Edit Address','Edit Address','-',?,'---','---','-','-',?,?,'-','-','-','-')", objcon.con)
                     cmd.Parameters.AddWithValue("@policy_no", item.SubItems(0).Text)
-                    cmd.Parameters.AddWithValue("@client_name", item.SubItems(1).Text)
                     cmd.Parameters.AddWithValue("@short_name", item.SubItems(1).Text)
                     cmd.Parameters.AddWithValue("@doc", CDateDMY(item.SubItems(2).Text))
                     cmd.Parameters.AddWithValue("@plan", Val(item.SubItems(3).Text))

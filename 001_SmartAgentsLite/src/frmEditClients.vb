@@ -35,7 +35,7 @@ Public Class frmEditClients
             Dim drr As OleDbDataReader
             drr = cmd1.ExecuteReader
             If drr.Read = True Then
-                Me.txtClient_Name.Text = drr.Item("client_name").ToString
+                Me.txtClient_Name.Text = drr.Item("short_name").ToString
                 Me.txtShortName.Text = drr.Item("short_name").ToString
                 If IsDBNull(drr.Item("birth_date")) = False Then Me.dtpBirth_Date.Value = drr.Item("birth_date")
                 Me.txtAge.Text = drr.Item("age").ToString
@@ -96,7 +96,7 @@ Public Class frmEditClients
                 objcon.con.Open()
             End If
             ' OleDb binds "?" by position: the values follow the SET list, then the policy number.
-            cmd = New OleDbCommand("UPDATE Customers SET client_name=?, short_name=?, birth_date=?, age=?, sex=?, address1=?, address2=?, address3=?, address4=?, pin=?, phone=?, email=?, age_proof=?, medical_code=?, nominee_reln=?, income_code=?, plan=?, plan_name=?, doc=?, term=?, ppt=?, sum_assured=?, mode=?, instl_prem=?, status=?, branch=?, agent_code=?, div_offr_code=?, accident=?, photo=?, signature=? WHERE policy_no=?", objcon.con)
+            cmd = New OleDbCommand("UPDATE Customers SET short_name=?, initial=?, birth_date=?, age=?, sex=?, address1=?, address2=?, address3=?, address4=?, pin=?, phone=?, email=?, age_proof=?, medical_code=?, nominee_reln=?, income_code=?, plan=?, plan_name=?, doc=?, term=?, ppt=?, sum_assured=?, mode=?, instl_prem=?, status=?, branch=?, agent_code=?, div_offr_code=?, accident=?, photo=?, signature=? WHERE policy_no=?", objcon.con)
             cmd.Parameters.AddWithValue("?", txtClient_Name.Text)
             cmd.Parameters.AddWithValue("?", txtShortName.Text)
             cmd.Parameters.AddWithValue("?", dtpBirth_Date.Text)

@@ -15,11 +15,11 @@ Public Class frmEmail
         If objcon.con.State = ConnectionState.Closed Then
             objcon.con.Open()
         End If
-        Dim DA As New OleDbDataAdapter("select client_name, email from Customers where email like '%@%' order by client_name", objcon.con)
+        Dim DA As New OleDbDataAdapter("select short_name, email from Customers where email like '%@%' order by short_name", objcon.con)
         DS.Clear()
         DA.Fill(DS, "Customers")
         ComboBox1.DataSource = DS.Tables("Customers")
-        ComboBox1.DisplayMember = "client_name"
+        ComboBox1.DisplayMember = "short_name"
         ComboBox1.ValueMember = "email"
         objcon.con.Close()
     End Sub

@@ -14,11 +14,11 @@ Public Class frmSMS
         If objcon.con.State = ConnectionState.Closed Then
             objcon.con.Open()
         End If
-        Dim DA As New OleDbDataAdapter("select client_name, phone from Customers where phone <> '-' and phone <> '' order by client_name", objcon.con)
+        Dim DA As New OleDbDataAdapter("select short_name, phone from Customers where phone <> '-' and phone <> '' order by short_name", objcon.con)
         DS.Clear()
         DA.Fill(DS, "Customers")
         ComboBox1.DataSource = DS.Tables("Customers")
-        ComboBox1.DisplayMember = "client_name"
+        ComboBox1.DisplayMember = "short_name"
         ComboBox1.ValueMember = "phone"
         objcon.con.Close()
     End Sub

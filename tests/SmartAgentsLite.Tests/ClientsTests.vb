@@ -27,7 +27,7 @@ Public Class ClientsTests
         ' Rate 50 + 12 x 0.8 + 5 = 64.6, less 2% = 63.308, less large-sum 1 = 62.308; x 100 + accident 100.
         Dim r As DataRow = Ui.Rows("select * from Customers").Rows.Cast(Of DataRow).Single()
         Assert.Equal("123456789", r("policy_no"))
-        Assert.Equal("Ram Kumar", r("client_name"))
+        Assert.Equal("Ram Kumar", r("short_name"))
         Assert.Equal(6331, CInt(r("instl_prem")))
         Assert.Equal(20, CInt(r("ppt")))
         Assert.Equal(21, CInt(r("status")))
@@ -78,7 +78,7 @@ Public Class ClientsTests
         Dim r As DataRow = Ui.Rows("select * from Customers").Rows(0)
         Assert.Equal("12 Park Road", r("address1"))
         Assert.Equal(7000, CInt(r("instl_prem")))
-        Assert.Equal("Ram Kumar", r("client_name"))
+        Assert.Equal("Ram Kumar", r("short_name"))
         f.Close()
     End Sub
 

@@ -20,8 +20,8 @@ Public Class OnlineTests
     End Sub
 
     Private Shared Sub AddClients()
-        Exec("INSERT INTO Customers (policy_no, client_name, phone, email) VALUES ('101', 'Asha Rao', '9000000011', 'asha@mail.example')")
-        Exec("INSERT INTO Customers (policy_no, client_name, phone, email) VALUES ('102', 'Vijay Shah', '-', 'vijay@mail.example')")
+        Exec("INSERT INTO Customers (policy_no, short_name, phone, email) VALUES ('101', 'Asha Rao', '9000000011', 'asha@mail.example')")
+        Exec("INSERT INTO Customers (policy_no, short_name, phone, email) VALUES ('102', 'Vijay Shah', '-', 'vijay@mail.example')")
     End Sub
 
     ''' <summary>Starts a stand-in server of stubs/ on its port; its messages land in files in a new folder.</summary>
@@ -142,9 +142,9 @@ Public Class OnlineTests
         f.Button3.PerformClick()
         f.Close()
         Assert.Contains("0 client(s) imported, 2 already there.", Ui.Boxes)
-        Dim t As DataTable = Ui.Rows("select client_name, doc, sum_assured, fup from Customers order by policy_no")
+        Dim t As DataTable = Ui.Rows("select short_name, doc, sum_assured, fup from Customers order by policy_no")
         Assert.Equal(2, t.Rows.Count)
-        Assert.Equal("Meena Iyer", t.Rows(1)("client_name"))
+        Assert.Equal("Meena Iyer", t.Rows(1)("short_name"))
         Assert.Equal(#6/15/2019#, CDate(t.Rows(0)("doc")))
         Assert.Equal(100000, CDbl(t.Rows(1)("sum_assured")))
         Assert.Equal(#6/1/2027#, CDate(t.Rows(1)("fup")))
