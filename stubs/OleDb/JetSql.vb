@@ -50,10 +50,13 @@ Namespace Global.System.Data.OleDb
                 Dim items = SplitTop(m.Groups(1).Value)
                 Dim al As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
                 For k = 0 To items.Count - 1
-                    Dim a = Regex.Match(items(k), "^(.*)\s+AS\s+\[?(\w+)\]?\s*$", RO)
+                    Dim a = Regex.Match(items(k), "^(.*)\s+AS\s+\[?([^\[\]]+?)\]?\s*$", RO)
                     Dim e = If(a.Success, a.Groups(1).Value, items(k))
                     For Each kv In al
-                        e = Regex.Replace(e, "(?<![\w.\[])\[?\b" & kv.Key & "\b\]?(?!\s*\()", "(" & kv.Value & ")", RegexOptions.IgnoreCase)
+                        ' Text in quotes and other bracketed names stay as they are.
+                        Dim name As String = kv.Key, expr As String = "(" & kv.Value & ")"
+                        e = Regex.Replace(e, "\[[^\]]*\]|'[^']*'|(?<![\w.])" & Regex.Escape(name) & "\b(?!\s*\()",
+                                          Function(x) If(x.Value.StartsWith("'") OrElse (x.Value.StartsWith("[") AndAlso Not String.Equals(x.Value.Trim("["c, "]"c), name, StringComparison.OrdinalIgnoreCase)), x.Value, expr), RegexOptions.IgnoreCase)
                     Next
                     If a.Success Then al(a.Groups(2).Value) = e
                     items(k) = If(a.Success, e & " AS [" & a.Groups(2).Value & "]", e)

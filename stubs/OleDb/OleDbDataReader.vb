@@ -108,6 +108,12 @@ Namespace Global.System.Data.OleDb
         Public Sub New(ByVal selectCommandText As String, ByVal selectConnection As OleDbConnection)
             SelectCommand = New OleDbCommand(selectCommandText, selectConnection)
         End Sub
+
+        Public Shadows Property SelectCommand As OleDbCommand
+            Get
+                Return CType(MyBase.SelectCommand, OleDbCommand) : End Get
+            Set(ByVal value As OleDbCommand)
+                MyBase.SelectCommand = value : End Set : End Property
     End Class
 
 End Namespace
