@@ -46,6 +46,7 @@ Partial Class frmMain
         Me.CreateCoverPageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MakeSinglePlanPresentationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MakeMultiplePlanPresentationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PlanDescriptionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator
         Me.DeletePresentationSingleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DeletePresentationMultipleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -220,7 +221,7 @@ Partial Class frmMain
         '
         'PresentationsToolStripMenuItem
         '
-        Me.PresentationsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CreateCoverPageToolStripMenuItem, Me.MakeSinglePlanPresentationToolStripMenuItem, Me.MakeMultiplePlanPresentationToolStripMenuItem, Me.ToolStripSeparator5, Me.DeletePresentationSingleToolStripMenuItem, Me.DeletePresentationMultipleToolStripMenuItem})
+        Me.PresentationsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CreateCoverPageToolStripMenuItem, Me.MakeSinglePlanPresentationToolStripMenuItem, Me.MakeMultiplePlanPresentationToolStripMenuItem, Me.PlanDescriptionToolStripMenuItem, Me.ToolStripSeparator5, Me.DeletePresentationSingleToolStripMenuItem, Me.DeletePresentationMultipleToolStripMenuItem})
         Me.PresentationsToolStripMenuItem.Name = "PresentationsToolStripMenuItem"
         Me.PresentationsToolStripMenuItem.Size = New System.Drawing.Size(93, 20)
         Me.PresentationsToolStripMenuItem.Text = " Presentations"
@@ -242,6 +243,12 @@ Partial Class frmMain
         Me.MakeMultiplePlanPresentationToolStripMenuItem.Name = "MakeMultiplePlanPresentationToolStripMenuItem"
         Me.MakeMultiplePlanPresentationToolStripMenuItem.Size = New System.Drawing.Size(245, 22)
         Me.MakeMultiplePlanPresentationToolStripMenuItem.Text = "Make Multiple Plan Presentation"
+        '
+        'PlanDescriptionToolStripMenuItem
+        '
+        Me.PlanDescriptionToolStripMenuItem.Name = "PlanDescriptionToolStripMenuItem"
+        Me.PlanDescriptionToolStripMenuItem.Size = New System.Drawing.Size(245, 22)
+        Me.PlanDescriptionToolStripMenuItem.Text = "Plan Description"
         '
         'ToolStripSeparator5
         '
@@ -631,6 +638,7 @@ Partial Class frmMain
     Friend WithEvents CreateCoverPageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MakeSinglePlanPresentationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MakeMultiplePlanPresentationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlanDescriptionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EditAgencyInformationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BackupDatabaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SendSMSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

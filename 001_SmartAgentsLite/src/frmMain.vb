@@ -451,6 +451,11 @@ System.Diagnostics.FileVersionInfo.GetVersionInfo(Application.StartupPath() + "\
         frmPresentation.Show()
     End Sub
 
+    Private Sub PlanDescriptionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlanDescriptionToolStripMenuItem.Click
+        frmPlanDescription.MdiParent = Me
+        frmPlanDescription.Show()
+    End Sub
+
     Private Sub CreateCoverPageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateCoverPageToolStripMenuItem.Click
         frmCoverImages.MdiParent = Me
         frmCoverImages.Show()

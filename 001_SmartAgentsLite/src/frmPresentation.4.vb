@@ -9,7 +9,7 @@ Partial Public Class frmPresentation
     Friend WithEvents txtBasic As System.Windows.Forms.TextBox
 
 
-    Private Sub txtAge_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtAge_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAge.TextChanged
         If (txtAge.Text = "") Then
 
         Else
@@ -18,7 +18,7 @@ Partial Public Class frmPresentation
     End Sub
 
 
-    Private Sub txtTerm_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtTerm_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTerm.TextChanged
 
         Call PlanPPT()
 
@@ -28,12 +28,12 @@ Partial Public Class frmPresentation
 
 
     End Sub
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         frmQuotation.Show()
     End Sub
 
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
 
         ' Jeevan Saral premiums come straight from the basic amount and skip Faktors and the input
         ' checks below.
@@ -91,12 +91,12 @@ Partial Public Class frmPresentation
 
     End Sub
 
-    Private Sub dtpCDate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpCDate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpCDate.TextChanged
         ' Holds the month number, 1 to 12, of the commencement date.
         txtLSMonth.Text = dtpCDate.Value.Month
     End Sub
 
-    Private Sub txtBasic_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBasic_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBasic.TextChanged
         If (txtBasic.Text = "") Then
 
         Else

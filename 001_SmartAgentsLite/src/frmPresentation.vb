@@ -1020,10 +1020,234 @@ Partial Public Class frmPresentation
         MsgBox("Record Inserted Successfully ...", MsgBoxStyle.Information, "Success")
 
     End Sub
+    Private Sub frmPresentation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Label19.Visible = False
+        txtBasic.Visible = False
+        Try
+            If objcon10.conL.State = ConnectionState.Closed Then objcon10.conL.Open()
+            cmd10 = New OleDbCommand("select Plan_Name from Plans order by Plan_Name", objcon10.conL)
+            Dim REC10 As OleDbDataReader = cmd10.ExecuteReader
+            While REC10.Read
+                cmbPlan_Name.Items.Add(REC10("Plan_Name"))
+            End While
+            REC10.Close()
+            objcon10.conL.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        QuotNo()
+        cmbMode.Text = "Select"
+        txtLSMonth.Text = dtpCDate.Value.Month
+    End Sub
+
+    ''' <summary>
+    ''' The next quotation number: one more than the highest saved in Quotation, kept in txtQuot.
+    ''' </summary>
+    Private Sub QuotNo()
+        Try
+            If objcon2.con.State = ConnectionState.Closed Then objcon2.con.Open()
+            cmd2 = New OleDbCommand("select max(QuotationNo) from Quotation", objcon2.con)
+            Dim Q As Object = cmd2.ExecuteScalar
+            If IsDBNull(Q) Then
+                txtQuot.Text = 0
+            Else
+                txtQuot.Text = Q
+            End If
+            objcon2.con.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        txtQuotNo.Text = CDbl(txtQuot.Text) + 1
+    End Sub
+
+    Private Sub cmbPlan_Name_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPlan_Name.TextChanged
+        Label19.Visible = (cmbPlan_Name.Text = "Jeevan Saral")
+        txtBasic.Visible = (cmbPlan_Name.Text = "Jeevan Saral")
+        Try
+            If objcon10.conL.State = ConnectionState.Closed Then objcon10.conL.Open()
+            cmd10 = New OleDbCommand("select * from Plans where (Plan_Name=?)", objcon10.conL)
+            cmd10.Parameters.AddWithValue("@Plan_Name", cmbPlan_Name.Text)
+            Dim REC10 As OleDbDataReader = cmd10.ExecuteReader
+            If REC10.Read Then
+                cmbPlan_No.Text = REC10("Plan_No")
+                txtMinAge.Text = REC10("Min_Age")
+                txtMaxAge.Text = REC10("Max_Age")
+                txtMinTerm.Text = REC10("Min_Term")
+                txtMaxTerm.Text = REC10("Max_Term")
+                txtAccident.Text = REC10("Accident")
+                txtLsa50.Text = REC10("LSA_50")
+                txtLsa100.Text = REC10("LSA_100")
+                txtLsa1000.Text = REC10("LSA_1000")
+            End If
+            REC10.Close()
+            ' The plan's own terms replace the term list.
+            cmd10 = New OleDbCommand("select Term from PlanTerms where (Plan_No=?) order by Term", objcon10.conL)
+            cmd10.Parameters.AddWithValue("@Plan_No", cmbPlan_No.Text)
+            REC10 = cmd10.ExecuteReader
+            txtTerm.Items.Clear()
+            While REC10.Read
+                txtTerm.Items.Add(CStr(REC10("Term")))
+            End While
+            REC10.Close()
+            objcon10.conL.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        PlanPPT()
+    End Sub
+
+    ''' <summary>
+    ''' The yearly premium per thousand for plan, age and term into txtMainFactors, with the yearly
+    ''' and half-yearly rebates. No matching rate leaves the boxes as they were.
+    ''' </summary>
     Private Sub Faktors()
+        Try
+            If objcon10.conL.State = ConnectionState.Closed Then objcon10.conL.Open()
+            cmd10 = New OleDbCommand("select * from PremiumRates where (Plan_No=? and Age=? and Term=?)", objcon10.conL)
+            cmd10.Parameters.AddWithValue("@Plan_No", cmbPlan_No.Text)
+            cmd10.Parameters.AddWithValue("@Age", txtAge.Text)
+            cmd10.Parameters.AddWithValue("@Term", txtTerm.Text)
+            Dim REC10 As OleDbDataReader = cmd10.ExecuteReader
+            If REC10.Read Then
+                txtMainFactors.Text = REC10("Factors")
+                txtYRebate.Text = REC10("Y_Rebate")
+                txtHyRebate.Text = REC10("HY_Rebate")
+            End If
+            REC10.Close()
+            objcon10.conL.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
+
+    ''' <summary>
+    ''' The premium paying term of the plan and term into cmbPPT.
+    ''' </summary>
     Private Sub PlanPPT()
+        Try
+            If objcon10.conL.State = ConnectionState.Closed Then objcon10.conL.Open()
+            cmd10 = New OleDbCommand("select PPT from PlanTerms where (Plan_No=? and Term=?)", objcon10.conL)
+            cmd10.Parameters.AddWithValue("@Plan_No", cmbPlan_No.Text)
+            cmd10.Parameters.AddWithValue("@Term", txtTerm.Text)
+            Dim REC10 As OleDbDataReader = cmd10.ExecuteReader
+            If REC10.Read Then cmbPPT.Text = REC10("PPT")
+            REC10.Close()
+            objcon10.conL.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
+
+    ''' <summary>
+    ''' Sets txtAccidentFigure from the plan number, as frmNewClient does: one unit per thousand of
+    ''' sum assured, 0, or the tabled rate of Acc_162/168/169. Other plans keep the previous figure.
+    ''' </summary>
     Private Sub AccidentBenefit()
+        Select Case cmbPlan_No.Text
+            Case "2"
+                txtAccidentFigure.Text = (CLng(txtSA.Text) / 1000).ToString()
+            Case "5", "14", "48", "75", "88", "90", "93", "103", "106", "107", "108", "114", "133", "136", "160", "165", "178", "179", "180", "181"
+                txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
+            Case "89"
+                txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000 + 100
+            Case "41", "43", "50", "91", "102", "147", "148", "149", "159", "164", "167", "171", "175", "177", "183", "184", "185", "186"
+                txtAccidentFigure.Text = 0
+            Case "162", "168", "169"
+                Try
+                    If objcon11Y.conL.State = ConnectionState.Closed Then objcon11Y.conL.Open()
+                    cmd11Y = New OleDbCommand("select Rates from Acc_" & cmbPlan_No.Text & " where (Term=? and PPT=?)", objcon11Y.conL)
+                    cmd11Y.Parameters.AddWithValue("@Term", txtTerm.Text)
+                    cmd11Y.Parameters.AddWithValue("@PPT", cmbPPT.Text)
+                    Dim REC11Y As OleDbDataReader = cmd11Y.ExecuteReader
+                    If REC11Y.Read Then
+                        If IsDBNull(REC11Y("Rates")) Then
+                            txtAccidentFigure.Text = 0
+                        Else
+                            txtAccidentFigure.Text = REC11Y("Rates") * (CDbl(txtSA.Text) / 1000)
+                        End If
+                    End If
+                    REC11Y.Close()
+                    objcon11Y.conL.Close()
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                End Try
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Saves the client and plan of the quotation, then its year rows (Loops). Saving stays off
+    ''' until New starts the next quotation.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If (txtAge.Text = "") Or Val(txtPremium.Text) <= 0 Then
+            MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
+            Exit Sub
+        End If
+        Try
+            If objcon2.con.State = ConnectionState.Closed Then objcon2.con.Open()
+            cmd2 = New OleDbCommand("INSERT INTO Quotation VALUES(?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)", objcon2.con)
+            cmd2.Parameters.AddWithValue("@QuotNo", txtQuotNo.Text)
+            cmd2.Parameters.AddWithValue("@CName", txtCName.Text)
+            cmd2.Parameters.AddWithValue("@DOB", dtpDOB.Text)
+            cmd2.Parameters.AddWithValue("@Age", txtAge.Text)
+            cmd2.Parameters.AddWithValue("@Add1", txtAdd1.Text)
+            cmd2.Parameters.AddWithValue("@Add2", txtAdd2.Text)
+            cmd2.Parameters.AddWithValue("@Add3", txtAdd3.Text)
+            cmd2.Parameters.AddWithValue("@Phone", txtPhone.Text)
+            cmd2.Parameters.AddWithValue("@Plan_Name", cmbPlan_Name.Text)
+            cmd2.Parameters.AddWithValue("@Plan_No", cmbPlan_No.Text)
+            cmd2.Parameters.AddWithValue("@Term", txtTerm.Text)
+            cmd2.Parameters.AddWithValue("@PPT", cmbPPT.Text)
+            cmd2.Parameters.AddWithValue("@DOC", dtpCDate.Text)
+            cmd2.Parameters.AddWithValue("@SA", txtSA.Text)
+            cmd2.Parameters.AddWithValue("@Mode", cmbMode.Text)
+            cmd2.Parameters.AddWithValue("@Premium", txtPremium.Text)
+            cmd2.Parameters.AddWithValue("@BonRate", txtBonRate.Text)
+            cmd2.Parameters.AddWithValue("@TaxRate", txtTaxRate.Text)
+            cmd2.ExecuteNonQuery()
+            objcon2.con.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Exit Sub
+        End Try
+        Loops()
+        Button1.Enabled = False
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Close()
+    End Sub
+
+    ''' <summary>
+    ''' Clears the form for the next quotation, with the boxes Loops keeps its running state in.
+    ''' </summary>
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        txtCName.Text = ""
+        dtpDOB.Value = Today
+        txtAge.Text = ""
+        txtAdd1.Text = ""
+        txtAdd2.Text = ""
+        txtAdd3.Text = ""
+        txtPhone.Text = 0
+        dtpCDate.Value = Today
+        txtTerm.Text = 0
+        cmbPPT.Text = 0
+        txtSA.Text = 0
+        txtBasic.Text = 0
+        cmbMode.Text = "Select"
+        txtPremium.Text = 0
+        txtBonRate.Text = 0
+        txtTaxRate.Text = 0
+        txtMoneyBack.Text = 0
+        txtReinvestment.Text = 0
+        txtRev.Text = 0
+        txtLSBonus.Text = 0
+        txtLSSFactors.Text = 0
+        TextBox2.Text = 0
+        TextBox3.Text = 0
+        TextBox4.Text = 0
+        QuotNo()
+        Button1.Enabled = True
     End Sub
 End Class
+
