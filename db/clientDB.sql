@@ -123,3 +123,10 @@ INSERT INTO Descript VALUES ('Jeevan Anand', 'Sample description. An endowment p
 INSERT INTO Descript VALUES ('Jeevan Saral', 'Sample description. The premium is chosen as a monthly basic amount; the sum assured on death is 250 times the basic premium.');
 
 COMMIT;
+
+-- Presentations: single plan presentation and its report
+-- Quotation: client and plan of a single plan quotation (frmPresentation Save; frmQuotation, frmDeleteQuotation)
+CREATE TABLE Quotation ([QuotationNo] NUMBER, [Client_Name] TEXT(250), [DOB] DATE, [Age] NUMBER,
+  [Address1] TEXT(250), [Address2] TEXT(250), [Address3] TEXT(250), [Phone] TEXT(50), [Plan_Name] TEXT(100),
+  [Plan_No] NUMBER, [Term] NUMBER, [PPT] NUMBER, [DOC] DATE, [Sum_Assured] NUMBER, [Mode] TEXT(20),
+  [Premium] NUMBER, [Bonus_Rate] NUMBER, [Tax_Rate] NUMBER);

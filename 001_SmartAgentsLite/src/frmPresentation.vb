@@ -1063,6 +1063,8 @@ Partial Public Class frmPresentation
     Private Sub cmbPlan_Name_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPlan_Name.TextChanged
         Label19.Visible = (cmbPlan_Name.Text = "Jeevan Saral")
         txtBasic.Visible = (cmbPlan_Name.Text = "Jeevan Saral")
+        ' The plan's own terms replace the term list.
+        txtTerm.Items.Clear()
         Try
             If objcon10.conL.State = ConnectionState.Closed Then objcon10.conL.Open()
             cmd10 = New OleDbCommand("select * from Plans where (Plan_Name=?)", objcon10.conL)
@@ -1080,11 +1082,9 @@ Partial Public Class frmPresentation
                 txtLsa1000.Text = REC10("LSA_1000")
             End If
             REC10.Close()
-            ' The plan's own terms replace the term list.
             cmd10 = New OleDbCommand("select Term from PlanTerms where (Plan_No=?) order by Term", objcon10.conL)
             cmd10.Parameters.AddWithValue("@Plan_No", cmbPlan_No.Text)
             REC10 = cmd10.ExecuteReader
-            txtTerm.Items.Clear()
             While REC10.Read
                 txtTerm.Items.Add(CStr(REC10("Term")))
             End While
