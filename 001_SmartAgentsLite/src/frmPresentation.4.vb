@@ -91,7 +91,7 @@ Partial Public Class frmPresentation
 
     End Sub
 
-    Private Sub dtpCDate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpCDate.TextChanged
+    Private Sub dtpCDate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpCDate.ValueChanged
         ' Holds the month number, 1 to 12, of the commencement date.
         txtLSMonth.Text = dtpCDate.Value.Month
     End Sub

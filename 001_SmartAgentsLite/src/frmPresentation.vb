@@ -1063,8 +1063,6 @@ Partial Public Class frmPresentation
     Private Sub cmbPlan_Name_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPlan_Name.TextChanged
         Label19.Visible = (cmbPlan_Name.Text = "Jeevan Saral")
         txtBasic.Visible = (cmbPlan_Name.Text = "Jeevan Saral")
-        ' The plan's own terms replace the term list.
-        txtTerm.Items.Clear()
         Try
             If objcon10.conL.State = ConnectionState.Closed Then objcon10.conL.Open()
             cmd10 = New OleDbCommand("select * from Plans where (Plan_Name=?)", objcon10.conL)
@@ -1081,13 +1079,6 @@ Partial Public Class frmPresentation
                 txtLsa100.Text = REC10("LSA_100")
                 txtLsa1000.Text = REC10("LSA_1000")
             End If
-            REC10.Close()
-            cmd10 = New OleDbCommand("select Term from PlanTerms where (Plan_No=?) order by Term", objcon10.conL)
-            cmd10.Parameters.AddWithValue("@Plan_No", cmbPlan_No.Text)
-            REC10 = cmd10.ExecuteReader
-            While REC10.Read
-                txtTerm.Items.Add(CStr(REC10("Term")))
-            End While
             REC10.Close()
             objcon10.conL.Close()
         Catch ex As Exception

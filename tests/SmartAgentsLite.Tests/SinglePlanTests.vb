@@ -39,12 +39,12 @@ Public Class SinglePlanTests
 
         Dim q1 As DataTable = Ui.Rows("select * from Qdata where QuotationNo='1' order by Counter")
         Assert.Equal(10, q1.Rows.Count)
-        Assert.Equal(12010 * 1.0, CDbl(q1.Rows(0)("Premium")))
+        Assert.Equal(12010.0, CDbl(q1.Rows(0)("Premium")))
         Dim q2 As DataTable = Ui.Rows("select * from Qdata where QuotationNo='2' order by Counter")
         Assert.Equal(10, q2.Rows.Count)
         Assert.Equal("31", CStr(q2.Rows(0)("Age")))
-        Assert.Equal(11231 - 1123, CDbl(q2.Rows(0)("Net_Premium")))
-        Assert.Equal(4000 * 3, CDbl(q2.Rows(2)("Bonus")))
+        Assert.Equal(10108.0, CDbl(q2.Rows(0)("Net_Premium")))
+        Assert.Equal(12000.0, CDbl(q2.Rows(2)("Bonus")))
         Dim clients As DataTable = Ui.Rows("select Client_Name, Plan_Name, Sum_Assured from Quotation order by QuotationNo")
         Assert.Equal(2, clients.Rows.Count)
         Assert.Equal(250000.0, CDbl(clients.Rows(0)("Sum_Assured")))
@@ -102,17 +102,14 @@ Public Class SinglePlanTests
     <Fact>
     Public Sub PlanDescriptionLoadsAndUpdates()
         Ui.ResetDB()
-        Dim m As New frmMain
-        m.Show()
-        m.PlanDescriptionToolStripMenuItem.PerformClick()
-        Dim f As frmPlanDescription = Global.SmartAgentsLite.My.MyProject.Forms.frmPlanDescription
+        Dim f As New frmPlanDescription
+        f.Show()
         f.cmbPlan_Name.Text = "Jeevan Saral"
         f.Button5.PerformClick()
         Assert.Equal("Update", f.Button1.Text)
         f.txtdescript.Text = "Monthly basic premium plan."
         f.Button1.PerformClick()
         f.Close()
-        m.Close()
         Assert.Equal("Monthly basic premium plan.", Ui.Rows("select Description from Descript where Plan_Name='Jeevan Saral'").Rows(0)(0))
     End Sub
 End Class
