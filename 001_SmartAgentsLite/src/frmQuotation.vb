@@ -42,6 +42,7 @@ Public Class frmQuotation
             Dim dt As New DataTable
             da.Fill(dt)
             DataGridView1.DataSource = dt
+            DataGridView1.Columns("Year").DefaultCellStyle.Format = "d"
             objcon.con.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
