@@ -17,8 +17,8 @@ CREATE TABLE Mosey ([Code] TEXT(255), [Compare] TEXT(255));
 CREATE TABLE insta ([date] TEXT(50));
 
 -- Clients. Customers: column order of frmOnlineFUPUpdate.InsertPolicy's INSERT ... VALUES (36 values).
-CREATE TABLE Customers ([policy_type] TEXT(10), [branch] TEXT(10), [policy_no] TEXT(25), [client_name] TEXT(250),
-  [short_name] TEXT(250), [status] NUMBER, [doc] DATE, [plan] NUMBER, [term] NUMBER, [ppt] NUMBER,
+CREATE TABLE Customers ([policy_type] TEXT(10), [branch] TEXT(10), [policy_no] TEXT(25), [short_name] TEXT(250),
+  [initial] TEXT(10), [status] NUMBER, [doc] DATE, [plan] NUMBER, [term] NUMBER, [ppt] NUMBER,
   [sum_assured] NUMBER, [mode] TEXT(10), [instl_prem] NUMBER, [birth_date] DATE, [fup] DATE, [age] NUMBER,
   [age_proof] TEXT(10), [sex] TEXT(10), [medical_code] TEXT(10), [nominee_reln] TEXT(10),
   [address1] TEXT(250), [address2] TEXT(250), [address3] TEXT(250), [address4] TEXT(250), [pin] TEXT(10),
@@ -123,6 +123,10 @@ INSERT INTO Descript VALUES ('Jeevan Anand', 'Sample description. An endowment p
 INSERT INTO Descript VALUES ('Jeevan Saral', 'Sample description. The premium is chosen as a monthly basic amount; the sum assured on death is 250 times the basic premium.');
 
 COMMIT;
+
+-- Transactions: receive premium, part premium (frmDeposits/frmRecevPremInPart.Button1, order of their eleven values)
+CREATE TABLE Receipts ([policy_no] TEXT(25), [client_name] TEXT(250), [plan] NUMBER, [mode] TEXT(10), [premium] NUMBER,
+  [fup] DATE, [rec_date] DATE, [amount] NUMBER, [due] NUMBER, [payment_type] TEXT(50), [cd_no] TEXT(50));
 
 -- Presentations: single plan presentation and its report
 -- Quotation: client and plan of a single plan quotation (frmPresentation Save; frmQuotation, frmDeleteQuotation)
