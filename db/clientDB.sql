@@ -127,3 +127,10 @@ COMMIT;
 -- Transactions: receive premium, part premium (frmDeposits/frmRecevPremInPart.Button1, order of their eleven values)
 CREATE TABLE Receipts ([policy_no] TEXT(25), [client_name] TEXT(250), [plan] NUMBER, [mode] TEXT(10), [premium] NUMBER,
   [fup] DATE, [rec_date] DATE, [amount] NUMBER, [due] NUMBER, [payment_type] TEXT(50), [cd_no] TEXT(50));
+
+-- Presentations: single plan presentation and its report
+-- Quotation: client and plan of a single plan quotation (frmPresentation Save; frmQuotation, frmDeleteQuotation)
+CREATE TABLE Quotation ([QuotationNo] NUMBER, [Client_Name] TEXT(250), [DOB] DATE, [Age] NUMBER,
+  [Address1] TEXT(250), [Address2] TEXT(250), [Address3] TEXT(250), [Phone] TEXT(50), [Plan_Name] TEXT(100),
+  [Plan_No] NUMBER, [Term] NUMBER, [PPT] NUMBER, [DOC] DATE, [Sum_Assured] NUMBER, [Mode] TEXT(20),
+  [Premium] NUMBER, [Bonus_Rate] NUMBER, [Tax_Rate] NUMBER);
