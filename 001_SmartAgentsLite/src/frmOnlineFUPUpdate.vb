@@ -380,7 +380,7 @@ Public Class frmOnlineFUPUpdate
         UpdateDatabase()
     End Sub
 
-    Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         ListView1.FullRowSelect = True
         ListView1.HideSelection = False
     End Sub
