@@ -312,35 +312,7 @@ Partial Public Class frmCalc
 
     ''' <summary>The instalment premium of the chosen mode, as the presentations compute it.</summary>
     Private Sub Premium_Calc()
-        Dim Y_Before, YF, MF, Prem_B4, Sum_Assured, Prem As Double
-        Sum_Assured = Val(txtPremSA.Text) / 1000
-        If cmbPremMode.Text = "Yearly" Then
-            Y_Before = CDbl(txtMainFactors.Text) * CDbl(txtYRebate.Text) / 100
-            YF = CDbl(txtMainFactors.Text) - Y_Before
-            Prem_B4 = YF - CDbl(txtB.Text)
-            Prem = Prem_B4 * Sum_Assured + CDbl(txtAccidentFigure.Text)
-        ElseIf cmbPremMode.Text = "Half-Yearly" Then
-            Y_Before = CDbl(txtMainFactors.Text) * CDbl(txtHyRebate.Text) / 100
-            YF = CDbl(txtMainFactors.Text) - Y_Before
-            Prem_B4 = YF - CDbl(txtB.Text)
-            Prem = (Prem_B4 * Sum_Assured + CDbl(txtAccidentFigure.Text)) / 2
-        ElseIf cmbPremMode.Text = "Quarterly" Then
-            Prem_B4 = CDbl(txtMainFactors.Text) - CDbl(txtB.Text)
-            Prem = (Prem_B4 * Sum_Assured + CDbl(txtAccidentFigure.Text)) / 4
-        ElseIf cmbPremMode.Text = "Monthly" Then
-            ' Monthly carries a 5% loading on the yearly amount.
-            Prem_B4 = CDbl(txtMainFactors.Text) - CDbl(txtB.Text)
-            YF = Prem_B4 * Sum_Assured + CDbl(txtAccidentFigure.Text)
-            MF = (YF * 5 / 100) + YF
-            Prem = MF / 12
-        ElseIf cmbPremMode.Text = "SSS" Then
-            Prem_B4 = CDbl(txtMainFactors.Text) - CDbl(txtB.Text)
-            Prem = (Prem_B4 * Sum_Assured + CDbl(txtAccidentFigure.Text)) / 12
-        ElseIf cmbPremMode.Text = "Single" Then
-            Prem_B4 = CDbl(txtMainFactors.Text) - CDbl(txtB.Text)
-            Prem = Prem_B4 * Sum_Assured + CDbl(txtAccidentFigure.Text)
-        End If
-        txtPremPremium.Text = CLng(Prem)
+        PlanFigures.Premium_Calc(cmbPremMode, txtMainFactors, txtYRebate, txtHyRebate, txtB, txtPremSA, txtAccidentFigure, txtPremPremium)
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click

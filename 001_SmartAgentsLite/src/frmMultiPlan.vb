@@ -1019,23 +1019,7 @@ Partial Public Class frmMultiPlan
     ''' half-yearly rebates in percent. With no matching row the boxes keep what they held.
     ''' </summary>
     Private Sub Faktors()
-        Try
-            If objcon4.conL.State = ConnectionState.Closed Then objcon4.conL.Open()
-            cmd4 = New OleDbCommand("select * from PremiumRates where (Plan_No=? and Age=? and Term=?)", objcon4.conL)
-            cmd4.Parameters.AddWithValue("?", cmbPlan_No.Text)
-            cmd4.Parameters.AddWithValue("?", txtAge.Text)
-            cmd4.Parameters.AddWithValue("?", txtTerm.Text)
-            Dim dr4 As OleDbDataReader = cmd4.ExecuteReader
-            If dr4.Read Then
-                txtMainFactors.Text = dr4.Item("Factors")
-                txtYRebate.Text = dr4.Item("Y_Rebate")
-                txtHyRebate.Text = dr4.Item("HY_Rebate")
-            End If
-            dr4.Close()
-            objcon4.conL.Close()
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
+        PlanFigures.Faktors(cmbPlan_No.Text, txtAge.Text, txtTerm.Text, txtMainFactors, txtYRebate, txtHyRebate)
     End Sub
 
     ''' <summary>
@@ -1044,36 +1028,14 @@ Partial Public Class frmMultiPlan
     ''' listed keeps the previous figure.
     ''' </summary>
     Private Sub AccidentBenefit()
-        Select Case cmbPlan_No.Text
-            Case "2", "5", "14", "48", "75", "88", "90", "93", "103", "106", "107", "108", "114", "133", "136", "160", "165", "178", "179", "180", "181"
-                txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-            Case "89"
-                txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000 + 100
-            Case "41", "43", "50", "91", "102", "147", "148", "149", "159", "164", "167", "171", "175", "177", "183", "184", "185", "186"
-                txtAccidentFigure.Text = 0
-            Case "162", "168", "169"
-                Try
-                    If objcon4.conL.State = ConnectionState.Closed Then objcon4.conL.Open()
-                    cmd4 = New OleDbCommand("select Rates from Acc_" & cmbPlan_No.Text & " where (Term=? and PPT=?)", objcon4.conL)
-                    cmd4.Parameters.AddWithValue("@Term", txtTerm.Text)
-                    cmd4.Parameters.AddWithValue("@PPT", cmbPPT.Text)
-                    Dim dr4 As OleDbDataReader = cmd4.ExecuteReader
-                    If dr4.Read Then
-                        If IsDBNull(dr4("Rates")) Then txtAccidentFigure.Text = 0 Else txtAccidentFigure.Text = dr4("Rates") * (CDbl(txtSA.Text) / 1000)
-                    End If
-                    dr4.Close()
-                    objcon4.conL.Close()
-                Catch ex As Exception
-                    MessageBox.Show(ex.Message)
-                End Try
-        End Select
+        PlanFigures.AccidentBenefit(cmbPlan_No, txtTerm, cmbPPT, txtSA, txtAccidentFigure)
     End Sub
 
     ''' <summary>
     ''' Writes the large-sum rebate for the chosen plan into txtB, as frmPresentation does.
     ''' </summary>
     Private Sub LargeSum()
-        LargeSumRebate.LargeSum(txtSA, cmbPlan_No, cmbPPT, cmbYer, txtB)
+        PlanFigures.LargeSum(txtSA, cmbPlan_No, cmbPPT, cmbYer, txtB)
     End Sub
 
     ''' <summary>
@@ -1081,44 +1043,7 @@ Partial Public Class frmMultiPlan
     ''' frmPresentation does.
     ''' </summary>
     Private Sub Premium_Calc()
-        Dim Y_Before, YF, MF, Prem_B4, Sum_Assured, SA_Y, Prem As Double
-        If cmbMode.Text = "Yearly" Then
-            Y_Before = CDbl(Me.txtMainFactors.Text) * CDbl(Me.txtYRebate.Text) / 100
-            YF = CDbl(Me.txtMainFactors.Text) - Y_Before
-            Prem_B4 = YF - CDbl(Me.txtB.Text)
-            Sum_Assured = CDbl(Me.txtSA.Text) / 1000
-            Prem = Prem_B4 * Sum_Assured + CDbl(Me.txtAccidentFigure.Text)
-            Me.txtPremium.Text = CLng(Prem)
-        ElseIf cmbMode.Text = "Half-Yearly" Then
-            Y_Before = CDbl(Me.txtMainFactors.Text) * CDbl(Me.txtHyRebate.Text) / 100
-            YF = CDbl(Me.txtMainFactors.Text) - Y_Before
-            Prem_B4 = YF - CDbl(Me.txtB.Text)
-            Sum_Assured = CDbl(Me.txtSA.Text) / 1000
-            Prem = (Prem_B4 * Sum_Assured + CDbl(Me.txtAccidentFigure.Text)) / 2
-            Me.txtPremium.Text = CLng(Prem)
-        ElseIf cmbMode.Text = "Quarterly" Then
-            Prem_B4 = CDbl(Me.txtMainFactors.Text) - CDbl(Me.txtB.Text)
-            Sum_Assured = CDbl(Me.txtSA.Text) / 1000
-            Prem = (Prem_B4 * Sum_Assured + CDbl(Me.txtAccidentFigure.Text)) / 4
-            Me.txtPremium.Text = CLng(Prem)
-        ElseIf cmbMode.Text = "Monthly" Then
-            Prem_B4 = CDbl(Me.txtMainFactors.Text) - CDbl(Me.txtB.Text)
-            SA_Y = CDbl(Me.txtSA.Text) / 1000
-            YF = Prem_B4 * SA_Y + CDbl(Me.txtAccidentFigure.Text)
-            MF = (YF * 5 / 100) + YF
-            Prem = MF / 12
-            Me.txtPremium.Text = CLng(Prem)
-        ElseIf cmbMode.Text = "SSS" Then
-            Prem_B4 = CDbl(Me.txtMainFactors.Text) - CDbl(Me.txtB.Text)
-            Sum_Assured = CDbl(Me.txtSA.Text) / 1000
-            Prem = (Prem_B4 * Sum_Assured + CDbl(Me.txtAccidentFigure.Text)) / 12
-            Me.txtPremium.Text = CLng(Prem)
-        ElseIf cmbMode.Text = "Single" Then
-            Prem_B4 = CDbl(Me.txtMainFactors.Text) - CDbl(Me.txtB.Text)
-            Sum_Assured = CDbl(Me.txtSA.Text) / 1000
-            Prem = Prem_B4 * Sum_Assured + CDbl(Me.txtAccidentFigure.Text)
-            Me.txtPremium.Text = CLng(Prem)
-        End If
+        PlanFigures.Premium_Calc(cmbMode, txtMainFactors, txtYRebate, txtHyRebate, txtB, txtSA, txtAccidentFigure, txtPremium)
     End Sub
 
     ''' <summary>
@@ -1132,18 +1057,7 @@ Partial Public Class frmMultiPlan
     ''' The premium paying term of the plan for the chosen term, from PlanTerms.
     ''' </summary>
     Private Sub PlanPPT()
-        Try
-            If objcon4.conL.State = ConnectionState.Closed Then objcon4.conL.Open()
-            cmd4 = New OleDbCommand("select PPT from PlanTerms where (Plan_No=? and Term=?)", objcon4.conL)
-            cmd4.Parameters.AddWithValue("?", cmbPlan_No.Text)
-            cmd4.Parameters.AddWithValue("?", txtTerm.Text)
-            Dim dr4 As OleDbDataReader = cmd4.ExecuteReader
-            If dr4.Read Then cmbPPT.Text = dr4.Item("PPT")
-            dr4.Close()
-            objcon4.conL.Close()
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
+        PlanFigures.PlanPPT(cmbPlan_No.Text, txtTerm.Text, cmbPPT)
     End Sub
 
     ''' <summary>

@@ -13,13 +13,6 @@ Partial Public Class frmNewClient
     Friend WithEvents txtAccidentFigure As System.Windows.Forms.TextBox
     Friend WithEvents txtB As System.Windows.Forms.TextBox
 
-    Private objcon13 As New ClassLIC
-    Private cmd13 As New System.Data.OleDb.OleDbCommand
-    Private objcon14 As New ClassLIC
-    Private cmd14 As New System.Data.OleDb.OleDbCommand
-    Private objcon15 As New ClassLIC
-    Private cmd15 As New System.Data.OleDb.OleDbCommand
-
     ''' <summary>
     ''' Builds the shown premium from the per-thousand rate in txtMainFactors, the deduction in
     ''' txtB, the sum assured and txtAccidentFigure, which must already hold the figure for the
@@ -83,236 +76,15 @@ Partial Public Class frmNewClient
     ''' plan code not listed here leaves the previous figure in place.
     ''' </summary>
     Private Sub AccidentBenefit()
-        If cmbPlan_Name.Text = "2" Then
-            ' Plan 2 converts the sum assured with CLng, so a fractional entry is rounded before
-            ' the division, unlike the other plans.
-            txtAccidentFigure.Text = (CLng(txtSA.Text) / 1000).ToString()
-        End If
-        If cmbPlan_Name.Text = "5" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "14" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "41" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "50" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "43" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "48" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "75" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "88" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "89" Then
-            ' Plan 89 adds a flat 100 on top of the per-thousand figure.
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000 + 100
-        End If
-        If cmbPlan_Name.Text = "90" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "91" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "93" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "102" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "103" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "106" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "107" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "108" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "114" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "133" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "136" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "147" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "148" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "149" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "159" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "160" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "162" Then
-            Dim dr13 As OleDb.OleDbDataReader
-            Try
-                If objcon13.conL.State = ConnectionState.Closed Then
-                    objcon13.conL.Open()
-                End If
-                ' OLE DB binds the ? placeholders by position, not by name, so the parameters must
-                ' be added Term first, then PPT.
-                cmd13 = New OleDb.OleDbCommand("select Rates from Acc_162 where (Term=? and PPT=?)", objcon13.conL)
-                cmd13.Parameters.AddWithValue("@Term", cmbTerm.Text)
-                cmd13.Parameters.AddWithValue("@PPT", cmbPPT.Text)
-                dr13 = cmd13.ExecuteReader()
-                ' If no row matches this term and paying term, the box keeps whatever figure it
-                ' held before.
-                If dr13.Read Then
-                    If IsDBNull(dr13("Rates")) Then
-                        txtAccidentFigure.Text = 0
-                    Else
-                        ' The tabled rate applies per thousand of sum assured: a rate of 1.5 with
-                        ' 200000 gives 300.
-                        txtAccidentFigure.Text = dr13("Rates") * (CDbl(txtSA.Text) / 1000)
-                    End If
-                End If
-                dr13.Close()
-                objcon13.conL.Close()
-            Catch ex As Exception
-                MessageBox.Show(ex.Message)
-            End Try
-        End If
-        If cmbPlan_Name.Text = "164" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "165" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "167" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "168" Then
-            Dim dr14 As OleDb.OleDbDataReader
-            Try
-                If objcon14.conL.State = ConnectionState.Closed Then
-                    objcon14.conL.Open()
-                End If
-                cmd14 = New OleDb.OleDbCommand("select Rates from Acc_168 where (Term=? and PPT=?)", objcon14.conL)
-                cmd14.Parameters.AddWithValue("@Term", cmbTerm.Text)
-                cmd14.Parameters.AddWithValue("@PPT", cmbPPT.Text)
-                dr14 = cmd14.ExecuteReader()
-                If dr14.Read Then
-                    If IsDBNull(dr14("Rates")) Then
-                        txtAccidentFigure.Text = 0
-                    Else
-                        txtAccidentFigure.Text = dr14("Rates") * (CDbl(txtSA.Text) / 1000)
-                    End If
-                End If
-                dr14.Close()
-                objcon14.conL.Close()
-            Catch ex As Exception
-                MessageBox.Show(ex.Message)
-            End Try
-        End If
-        If cmbPlan_Name.Text = "169" Then
-            Dim dr15 As OleDb.OleDbDataReader
-            Try
-                If objcon15.conL.State = ConnectionState.Closed Then
-                    objcon15.conL.Open()
-                End If
-                cmd15 = New OleDb.OleDbCommand("select Rates from Acc_169 where (Term=? and PPT=?)", objcon15.conL)
-                cmd15.Parameters.AddWithValue("@Term", cmbTerm.Text)
-                cmd15.Parameters.AddWithValue("@PPT", cmbPPT.Text)
-                dr15 = cmd15.ExecuteReader()
-                If dr15.Read Then
-                    If IsDBNull(dr15("Rates")) Then
-                        txtAccidentFigure.Text = 0
-                    Else
-                        txtAccidentFigure.Text = dr15("Rates") * (CDbl(txtSA.Text) / 1000)
-                    End If
-                End If
-                dr15.Close()
-                objcon15.conL.Close()
-            Catch ex As Exception
-                MessageBox.Show(ex.Message)
-            End Try
-        End If
-        If cmbPlan_Name.Text = "171" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "175" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "177" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "178" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "179" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "180" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "181" Then
-            txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-        End If
-        If cmbPlan_Name.Text = "183" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "184" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "185" Then
-            txtAccidentFigure.Text = 0
-        End If
-        If cmbPlan_Name.Text = "186" Then
-            txtAccidentFigure.Text = 0
-        End If
+        PlanFigures.AccidentBenefit(cmbPlan_Name, cmbTerm, cmbPPT, txtSA, txtAccidentFigure)
     End Sub
-    Private objcon16 As New ClassLIC
-    Private cmd16 As New System.Data.OleDb.OleDbCommand
-    Private objcon17 As New ClassLIC
-    Private cmd17 As New System.Data.OleDb.OleDbCommand
 
     ''' <summary>
     ''' Sets cmbPPT to the premium paying term of the plan and term in PlanTerms. If no row
     ''' matches, the box keeps the term it held before.
     ''' </summary>
     Private Sub PlanPPT()
-        Dim dr17 As OleDb.OleDbDataReader
-        Try
-            If objcon17.conL.State = ConnectionState.Closed Then
-                objcon17.conL.Open()
-            End If
-            cmd17 = New OleDb.OleDbCommand("select PPT from PlanTerms where (Plan_No=? and Term=?)", objcon17.conL)
-            cmd17.Parameters.AddWithValue("@Plan_No", cmbPlan_Name.Text)
-            cmd17.Parameters.AddWithValue("@Term", cmbTerm.Text)
-            dr17 = cmd17.ExecuteReader()
-            If dr17.Read Then
-                If IsDBNull(dr17("PPT")) Then
-                    cmbPPT.Text = 0
-                Else
-                    cmbPPT.Text = dr17("PPT")
-                End If
-            End If
-            dr17.Close()
-            objcon17.conL.Close()
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
+        PlanFigures.PlanPPT(cmbPlan_Name.Text, cmbTerm.Text, cmbPPT)
     End Sub
     ''' <summary>
     ''' Reads the yearly premium per thousand sum assured for the plan, age and term from
@@ -320,44 +92,13 @@ Partial Public Class frmNewClient
     ''' row matches, the three boxes keep what they held before.
     ''' </summary>
     Private Sub Faktors()
-        Dim dr16 As OleDb.OleDbDataReader
-        Try
-            If objcon16.conL.State = ConnectionState.Closed Then
-                objcon16.conL.Open()
-            End If
-            cmd16 = New OleDb.OleDbCommand("select * from PremiumRates where (Plan_No=? and Age=? and Term=?)", objcon16.conL)
-            cmd16.Parameters.AddWithValue("@Plan_No", cmbPlan_Name.Text)
-            cmd16.Parameters.AddWithValue("@Age", txtAge.Text)
-            cmd16.Parameters.AddWithValue("@Term", cmbTerm.Text)
-            dr16 = cmd16.ExecuteReader()
-            If dr16.Read Then
-                If IsDBNull(dr16("Factors")) Then
-                    txtMainFactors.Text = 0
-                Else
-                    txtMainFactors.Text = dr16("Factors")
-                End If
-                If IsDBNull(dr16("Y_Rebate")) Then
-                    txtYRebate.Text = 0
-                Else
-                    txtYRebate.Text = dr16("Y_Rebate")
-                End If
-                If IsDBNull(dr16("HY_Rebate")) Then
-                    txtHyRebate.Text = 0
-                Else
-                    txtHyRebate.Text = dr16("HY_Rebate")
-                End If
-            End If
-            dr16.Close()
-            objcon16.conL.Close()
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
+        PlanFigures.Faktors(cmbPlan_Name.Text, txtAge.Text, cmbTerm.Text, txtMainFactors, txtYRebate, txtHyRebate)
     End Sub
     ''' <summary>
     ''' Writes the large-sum rebate for the plan in cmbPlan_Name into txtB, as frmPresentation does.
     ''' Branches are tested in order and the first match wins; no match leaves txtB as it was.
     ''' </summary>
     Private Sub LargeSum()
-        LargeSumRebate.LargeSum(txtSA, cmbPlan_Name, cmbPPT, cmbYer, txtB)
+        PlanFigures.LargeSum(txtSA, cmbPlan_Name, cmbPPT, cmbYer, txtB)
     End Sub
 End Class

@@ -12,6 +12,6 @@ Partial Public Class frmPresentation
     ''' the first match wins. If no branch matches, txtB keeps whatever it held before.
     ''' </summary>
     Private Sub LargeSum()
-        LargeSumRebate.LargeSum(txtSA, cmbPlan_No, cmbPPT, cmbYer, txtB)
+        PlanFigures.LargeSum(txtSA, cmbPlan_No, cmbPPT, cmbYer, txtB)
     End Sub
 End Class

@@ -1092,41 +1092,14 @@ Partial Public Class frmPresentation
     ''' and half-yearly rebates. No matching rate leaves the boxes as they were.
     ''' </summary>
     Private Sub Faktors()
-        Try
-            If objcon10.conL.State = ConnectionState.Closed Then objcon10.conL.Open()
-            cmd10 = New OleDbCommand("select * from PremiumRates where (Plan_No=? and Age=? and Term=?)", objcon10.conL)
-            cmd10.Parameters.AddWithValue("@Plan_No", cmbPlan_No.Text)
-            cmd10.Parameters.AddWithValue("@Age", txtAge.Text)
-            cmd10.Parameters.AddWithValue("@Term", txtTerm.Text)
-            Dim REC10 As OleDbDataReader = cmd10.ExecuteReader
-            If REC10.Read Then
-                txtMainFactors.Text = REC10("Factors")
-                txtYRebate.Text = REC10("Y_Rebate")
-                txtHyRebate.Text = REC10("HY_Rebate")
-            End If
-            REC10.Close()
-            objcon10.conL.Close()
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
+        PlanFigures.Faktors(cmbPlan_No.Text, txtAge.Text, txtTerm.Text, txtMainFactors, txtYRebate, txtHyRebate)
     End Sub
 
     ''' <summary>
     ''' The premium paying term of the plan and term into cmbPPT.
     ''' </summary>
     Private Sub PlanPPT()
-        Try
-            If objcon10.conL.State = ConnectionState.Closed Then objcon10.conL.Open()
-            cmd10 = New OleDbCommand("select PPT from PlanTerms where (Plan_No=? and Term=?)", objcon10.conL)
-            cmd10.Parameters.AddWithValue("@Plan_No", cmbPlan_No.Text)
-            cmd10.Parameters.AddWithValue("@Term", txtTerm.Text)
-            Dim REC10 As OleDbDataReader = cmd10.ExecuteReader
-            If REC10.Read Then cmbPPT.Text = REC10("PPT")
-            REC10.Close()
-            objcon10.conL.Close()
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
+        PlanFigures.PlanPPT(cmbPlan_No.Text, txtTerm.Text, cmbPPT)
     End Sub
 
     ''' <summary>
@@ -1134,35 +1107,7 @@ Partial Public Class frmPresentation
     ''' sum assured, 0, or the tabled rate of Acc_162/168/169. Other plans keep the previous figure.
     ''' </summary>
     Private Sub AccidentBenefit()
-        Select Case cmbPlan_No.Text
-            Case "2"
-                txtAccidentFigure.Text = (CLng(txtSA.Text) / 1000).ToString()
-            Case "5", "14", "48", "75", "88", "90", "93", "103", "106", "107", "108", "114", "133", "136", "160", "165", "178", "179", "180", "181"
-                txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000
-            Case "89"
-                txtAccidentFigure.Text = CDbl(txtSA.Text) / 1000 + 100
-            Case "41", "43", "50", "91", "102", "147", "148", "149", "159", "164", "167", "171", "175", "177", "183", "184", "185", "186"
-                txtAccidentFigure.Text = 0
-            Case "162", "168", "169"
-                Try
-                    If objcon11Y.conL.State = ConnectionState.Closed Then objcon11Y.conL.Open()
-                    cmd11Y = New OleDbCommand("select Rates from Acc_" & cmbPlan_No.Text & " where (Term=? and PPT=?)", objcon11Y.conL)
-                    cmd11Y.Parameters.AddWithValue("@Term", txtTerm.Text)
-                    cmd11Y.Parameters.AddWithValue("@PPT", cmbPPT.Text)
-                    Dim REC11Y As OleDbDataReader = cmd11Y.ExecuteReader
-                    If REC11Y.Read Then
-                        If IsDBNull(REC11Y("Rates")) Then
-                            txtAccidentFigure.Text = 0
-                        Else
-                            txtAccidentFigure.Text = REC11Y("Rates") * (CDbl(txtSA.Text) / 1000)
-                        End If
-                    End If
-                    REC11Y.Close()
-                    objcon11Y.conL.Close()
-                Catch ex As Exception
-                    MessageBox.Show(ex.Message)
-                End Try
-        End Select
+        PlanFigures.AccidentBenefit(cmbPlan_No, txtTerm, cmbPPT, txtSA, txtAccidentFigure)
     End Sub
 
     ''' <summary>
