@@ -4,23 +4,9 @@ Public Class frmDeleteCustomer
 
     Dim objcon As New ClassCon
     Dim cmd As New OleDbCommand
-    Dim objcon2 As New ClassCon
-    Dim DS As New DataSet
-
-    Private Sub Policies()
-        If objcon2.con.State = ConnectionState.Closed Then
-            objcon2.con.Open()
-        End If
-        Dim DA As New OleDbDataAdapter("select * from Customers order by policy_no", objcon2.con)
-        DS.Clear()
-        DA.Fill(DS, "Customers")
-        Me.cmbSlectPolicy.DataSource = (DS.Tables("Customers"))
-        cmbSlectPolicy.DisplayMember = "policy_no"
-        objcon2.con.Close()
-    End Sub
 
     Private Sub frmDeleteCustomer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Call Policies()
+        ClientPolicies.Policies(cmbSlectPolicy)
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -49,7 +35,7 @@ Public Class frmDeleteCustomer
             Next
             objcon.con.Close()
             MsgBox("Record Deleted Successfully ...", MsgBoxStyle.Information, "Success")
-            Call Policies()
+            ClientPolicies.Policies(cmbSlectPolicy)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

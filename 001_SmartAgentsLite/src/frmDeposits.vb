@@ -8,19 +8,6 @@ Public Class frmDeposits
 
     Dim objcon As New ClassCon
     Dim cmd As New OleDbCommand
-    Dim DS As New DataSet
-
-    Private Sub Policies()
-        If objcon.con.State = ConnectionState.Closed Then
-            objcon.con.Open()
-        End If
-        Dim DA As New OleDbDataAdapter("select * from Customers order by policy_no", objcon.con)
-        DS.Clear()
-        DA.Fill(DS, "Customers")
-        Me.cmbSlectPolicy.DataSource = (DS.Tables("Customers"))
-        cmbSlectPolicy.DisplayMember = "policy_no"
-        objcon.con.Close()
-    End Sub
 
     Private Sub Load_Data()
         Try
@@ -45,7 +32,7 @@ Public Class frmDeposits
     End Sub
 
     Private Sub frmDeposits_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Call Policies()
+        ClientPolicies.Policies(cmbSlectPolicy)
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click

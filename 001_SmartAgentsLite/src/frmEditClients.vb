@@ -6,20 +6,6 @@ Public Class frmEditClients
     Dim cmd As New OleDbCommand
     Dim objcon1 As New ClassCon
     Dim cmd1 As New OleDbCommand
-    Dim objcon2 As New ClassCon
-    Dim DS As New DataSet
-
-    Private Sub Policies()
-        If objcon2.con.State = ConnectionState.Closed Then
-            objcon2.con.Open()
-        End If
-        Dim DA As New OleDbDataAdapter("select * from Customers order by policy_no", objcon2.con)
-        DS.Clear()
-        DA.Fill(DS, "Customers")
-        Me.cmbSlectPolicy.DataSource = (DS.Tables("Customers"))
-        cmbSlectPolicy.DisplayMember = "policy_no"
-        objcon2.con.Close()
-    End Sub
 
     ''' <summary>
     ''' Shows the Customers row of the chosen policy, the fields frmNewClient saves. If no row
@@ -75,7 +61,7 @@ Public Class frmEditClients
     End Sub
 
     Private Sub frmEditClients_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Call Policies()
+        ClientPolicies.Policies(cmbSlectPolicy)
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click

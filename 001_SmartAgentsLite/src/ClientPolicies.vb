@@ -1,0 +1,40 @@
+Imports System.Data.OleDb
+''' <summary>
+''' What the client forms share with frmPremiumSubmission: the policy combo filled from Customers, and the rows
+''' of one policy in a grid.
+''' </summary>
+Module ClientPolicies
+
+    ''' <summary>
+    ''' Fills a form's policy combo from Customers, as frmPremiumSubmission.Policies does. The combo's Text is the
+    ''' displayed policy_no, which the forms use as the policy key.
+    ''' </summary>
+    Friend Sub Policies(ByVal cmbSlectPolicy As ComboBox)
+        Dim objcon2 As New ClassCon
+        Dim DS As New DataSet
+        objcon2.con.Open()
+        Dim DA As New OleDbDataAdapter("select * from Customers order by policy_no", objcon2.con)
+        DA.Fill(DS, "Customers")
+        cmbSlectPolicy.DataSource = (DS.Tables("Customers"))
+        cmbSlectPolicy.DisplayMember = "policy_no"
+        objcon2.con.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the rows of a client table (ClientFamily, ClientMedicalHistory, ClientNominee) for one policy.
+    ''' </summary>
+    Friend Sub Load_Data(ByVal table As String, ByVal policyNo As String, ByVal grid As DataGridView)
+        Dim objcon1 As New ClassCon
+        Try
+            objcon1.con.Open()
+            Dim cmd1 As New OleDbCommand("select * from " & table & " where (policy_no=?)", objcon1.con)
+            cmd1.Parameters.AddWithValue("?", policyNo)
+            Dim dt As New DataTable
+            dt.Load(cmd1.ExecuteReader)
+            grid.DataSource = dt
+            objcon1.con.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+End Module
