@@ -46,7 +46,7 @@ Partial Class frmCoverImages
         'ListBox1
         '
         Me.ListBox1.FormattingEnabled = True
-        Me.ListBox1.Items.AddRange(New Object() {"BG", "BG1", "bgs", "Apple_aurora_blue"})
+        Me.ListBox1.Items.AddRange(New Object() {"BG", "BG1", "bgs", "Apple-aurora-blue"})
         Me.ListBox1.Location = New System.Drawing.Point(15, 30)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(130, 160)

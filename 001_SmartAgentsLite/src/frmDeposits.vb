@@ -39,8 +39,16 @@ Public Class frmDeposits
         Call Load_Data()
     End Sub
 
-    Private Sub txtAmount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAmount.TextChanged, txtPremium_Amount.TextChanged
-        txtDue.Text = Val(txtPremium_Amount.Text) - Val(txtAmount.Text)
+    ''' <summary>The amount due: the premium less all amounts already received for this policy and FUP, less this amount.</summary>
+    Private Sub txtAmount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAmount.TextChanged, txtPremium_Amount.TextChanged, dtpFUP.ValueChanged
+        Dim objconDue As New ClassCon
+        objconDue.con.Open()
+        Dim cmdDue As New OleDbCommand("select sum(amount) from Receipts where policy_no=? and fup=?", objconDue.con)
+        cmdDue.Parameters.AddWithValue("?", cmbSlectPolicy.Text)
+        cmdDue.Parameters.AddWithValue("?", dtpFUP.Value.Date)
+        Dim received As Object = cmdDue.ExecuteScalar
+        objconDue.con.Close()
+        txtDue.Text = Val(txtPremium_Amount.Text) - IIf(IsDBNull(received), 0, received) - Val(txtAmount.Text)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

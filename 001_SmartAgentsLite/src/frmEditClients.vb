@@ -22,7 +22,7 @@ Public Class frmEditClients
             drr = cmd1.ExecuteReader
             If drr.Read = True Then
                 Me.txtClient_Name.Text = drr.Item("short_name").ToString
-                Me.txtShortName.Text = drr.Item("short_name").ToString
+                Me.txtShortName.Text = drr.Item("initial").ToString
                 If IsDBNull(drr.Item("birth_date")) = False Then Me.dtpBirth_Date.Value = drr.Item("birth_date")
                 Me.txtAge.Text = drr.Item("age").ToString
                 Me.cmbSex.Text = drr.Item("sex").ToString

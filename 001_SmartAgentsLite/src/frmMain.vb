@@ -237,6 +237,7 @@ System.Diagnostics.FileVersionInfo.GetVersionInfo(Application.StartupPath() + "\
     End Sub
 
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.ApplicationExitCall Then Exit Sub
         frmCalc.Close()
         Application.Exit()
         End

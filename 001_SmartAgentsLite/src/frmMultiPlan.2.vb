@@ -95,7 +95,7 @@ Partial Public Class frmMultiPlan
         lbl165.Visible = False
         txtBasic.Visible = False
         ComboPlanName()
-        cmbMode.Text = "Select..."
+        cmbMode.Text = "Select"
         txtTerm.Text = 0
     End Sub
 
@@ -155,7 +155,7 @@ Partial Public Class frmMultiPlan
         txtTerm.Text = 0
         dtpCDate.Text = Today
         txtSA.Text = ""
-        cmbMode.Text = "Select..."
+        cmbMode.Text = "Select"
         txtPremium.Text = ""
         txtBonRate.Text = ""
         txtTaxRate.Text = ""

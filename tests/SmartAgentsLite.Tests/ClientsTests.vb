@@ -66,6 +66,7 @@ Public Class ClientsTests
     Public Sub EditClientUpdatesRow()
         Ui.ResetDB()
         SaveClient("111").Close()
+        MoneyTests.Exec("UPDATE Customers SET initial='R'")
         Dim f As New frmEditClients
         f.Show()
         f.cmbSlectPolicy.Text = "111"
@@ -79,6 +80,7 @@ Public Class ClientsTests
         Assert.Equal("12 Park Road", r("address1"))
         Assert.Equal(7000, CInt(r("instl_prem")))
         Assert.Equal("Ram Kumar", r("short_name"))
+        Assert.Equal("R", r("initial"))
         f.Close()
     End Sub
 

@@ -37,17 +37,18 @@ Public Class MoneyTests
     Public Sub ReceiptAndPartReceiptAreSaved()
         Ui.ResetDB()
         AddClient("501", "Ravi Kumar", 14, 21, 1200, "2026-03-15")
-        Receive(New frmDeposits, "1200")
         Receive(New frmRecevPremInPart, "400")
+        Receive(New frmRecevPremInPart, "500")
+        Receive(New frmDeposits, "300")
         Dim rows As DataTable = Ui.Rows("select * from Receipts order by amount desc")
-        Assert.Equal(2, rows.Rows.Count)
+        Assert.Equal(3, rows.Rows.Count)
         Assert.Equal("Ravi Kumar", rows.Rows(0)("client_name"))
         Assert.Equal(1200.0, CDbl(rows.Rows(0)("premium")))
         Assert.Equal(#3/15/2026#, CDate(rows.Rows(0)("fup")))
         Assert.Equal(#3/10/2026#, CDate(rows.Rows(0)("rec_date")))
-        Assert.Equal(0.0, CDbl(rows.Rows(0)("due")))
-        Assert.Equal(400.0, CDbl(rows.Rows(1)("amount")))
+        Assert.Equal(300.0, CDbl(rows.Rows(0)("due")))
         Assert.Equal(800.0, CDbl(rows.Rows(1)("due")))
+        Assert.Equal(0.0, CDbl(rows.Rows(2)("due")))
     End Sub
 
     <Fact>

@@ -55,13 +55,13 @@ Public Class RegistersTests
         MoneyTests.Exec("INSERT INTO Agents (Name, Mobile, Email, Address) VALUES ('Anil Mehta', '9800000000', 'anil@mail.example', 'MG Road, Pune')")
         Dim c As New frmCoverImages
         c.Show()
-        c.ListBox1.SelectedItem = "BG1"
+        c.ListBox1.SelectedItem = "Apple-aurora-blue"
         c.txtTitle.Text = "Retirement Plan"
         c.txtClient_Name.Text = "Ravi Kumar"
         c.Button1.PerformClick()
         Dim f As New frmPresentationCoverPage
         f.Show()
-        Assert.Equal("BG1", SmartAgentsLite.My.MySettings.Default.CoverImage)
+        Assert.Equal("Apple-aurora-blue", SmartAgentsLite.My.MySettings.Default.CoverImage)
         Assert.NotNull(f.PictureBox1.Image)
         Assert.Equal("Retirement Plan", f.lblTitle.Text)
         Assert.Equal("Ravi Kumar", f.lblClient.Text)
