@@ -55,7 +55,7 @@ Public Class RegistersTests
         MoneyTests.Exec("INSERT INTO Agents (Name, Mobile, Email, Address) VALUES ('Anil Mehta', '9800000000', 'anil@mail.example', 'MG Road, Pune')")
         Dim c As New frmCoverImages
         c.Show()
-        c.ListBox1.SelectedItem = "Apple-aurora-blue"
+        c.ListBox1.SelectedIndex = 3 ' the last picture of the list, Apple-aurora-blue
         c.txtTitle.Text = "Retirement Plan"
         c.txtClient_Name.Text = "Ravi Kumar"
         c.Button1.PerformClick()
