@@ -227,6 +227,8 @@ System.Diagnostics.FileVersionInfo.GetVersionInfo(Application.StartupPath() + "\
                     ToolStripLabel4.Text = dr.Item("Licence_Expiry")
                 End If
             End If
+            dr.Close()
+            objcon.con.Close()
         End If
     End Sub
 
@@ -440,6 +442,7 @@ System.Diagnostics.FileVersionInfo.GetVersionInfo(Application.StartupPath() + "\
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
+            objcon12.con.Close()
         End Try
     End Sub
 

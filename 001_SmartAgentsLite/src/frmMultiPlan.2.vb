@@ -37,9 +37,8 @@ Partial Public Class frmMultiPlan
 
     ' Joined to ValueChanged: .NET raises it together with TextChanged, Mono's picker raises only it.
     Private Sub dtpDOB_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpDOB.ValueChanged
-        ' Only calendar years are compared, so a client whose birthday has not yet come this year
-        ' is counted one year older.
-        txtAge.Text = Today.Year - dtpDOB.Value.Year
+        ' Age in completed years: one less while this year's birthday is still to come.
+        txtAge.Text = Today.Year - dtpDOB.Value.Year - If(dtpDOB.Value.Date.AddYears(Today.Year - dtpDOB.Value.Year) > Today, 1, 0)
         txtLSMonth.Text = dtpCDate.Value.Month
     End Sub
 
@@ -157,8 +156,8 @@ Partial Public Class frmMultiPlan
         txtSA.Text = ""
         cmbMode.Text = "Select"
         txtPremium.Text = ""
-        txtBonRate.Text = ""
-        txtTaxRate.Text = ""
+        txtBonRate.Text = 0
+        txtTaxRate.Text = 0
         ' The presentation button becomes available only once a new quotation is started here, and
         ' this button then disables itself.
         Button1.Enabled = True
@@ -173,9 +172,12 @@ Partial Public Class frmMultiPlan
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        ' TextBox1 counts the plans added to this quotation, one per click.
-        TextBox1.Text = CDbl(TextBox1.Text) + 1
         If cmbPlan_Name.Text = "Jeevan Saral" Then
+            If txtAge.Text = "" Or Not IsNumeric(txtBasic.Text) Then
+                MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
+                txtBasic.Focus()
+                Exit Sub
+            End If
             If cmbMode.Text = "Yearly" Then
                 ' Premium is the basic amount times a mode factor times instalments per period.
                 ' For example, a basic of 1000 on Yearly gives CLng(1000 * 1.00083 * 12) =
@@ -198,19 +200,19 @@ Partial Public Class frmMultiPlan
                 txtAge.Focus()
                 Exit Sub
             End If
-            If txtSA.Text <= 0 Then
+            If Not IsNumeric(txtSA.Text) OrElse txtSA.Text <= 0 Then
                 MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
                 txtSA.Focus()
                 Exit Sub
             End If
-            If txtTerm.Text = 0 Then
+            If Not IsNumeric(txtTerm.Text) OrElse txtTerm.Text = 0 Then
                 MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
                 txtTerm.Focus()
                 Exit Sub
             End If
             If cmbMode.Text = "Select" Then
                 MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
-                txtPremium.Focus()
+                cmbMode.Focus()
                 Exit Sub
             End If
 
@@ -218,6 +220,8 @@ Partial Public Class frmMultiPlan
             LargeSum()
             Premium_Calc()
         End If
+        ' TextBox1 counts the plans added to this quotation, one per added plan.
+        TextBox1.Text = CDbl(TextBox1.Text) + 1
         ' Runs for both branches, after the premium has been set.
         AddingDataRow()
 

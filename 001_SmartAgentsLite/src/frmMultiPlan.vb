@@ -61,11 +61,10 @@ Partial Public Class frmMultiPlan
                         currPremium = CInt(txtPremium.Text) * 1
                     End If
                 End If
-                ' CLng rounds the tax rate to a whole number before use, using banker's
-                ' rounding, so 4.5 becomes 4. The Integer result is also rounded. For example,
-                ' a monthly premium of 1500 gives 18000 a year. At rate 4.5 that is treated as
-                ' 4%, giving 720 tax and 17280 net; at rate 5 it gives 900 and 17100.
-                Dim currClass As Integer = currPremium * CLng(txtTaxRate.Text) / 100
+                ' The tax rate is used as entered; the Integer result is rounded. For example,
+                ' a monthly premium of 1500 gives 18000 a year. At rate 4.5 that gives 810 tax
+                ' and 17190 net; at rate 5 it gives 900 and 17100.
+                Dim currClass As Integer = currPremium * CDbl(txtTaxRate.Text) / 100
                 Dim currPDl As Integer = currPremium - currClass
                 ' Bonus is a rate per thousand of SA, accrued in a straight line by year and
                 ' rounded into an Integer. For example, SA 100000 at rate 45 gives 4500 a
@@ -75,9 +74,9 @@ Partial Public Class frmMultiPlan
                 ' Plans in this list read BonusChart by plan and premium year only. The CMJM50
                 ' column is read when txtLSMonth is 3 or less, and the CMAD50 column in the
                 ' next branch when it is 4 or more.
-                If (i <= cmbPPT.Text And txtLSMonth.Text <= 3 And cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" _
+                If (i <= cmbPPT.Text And txtLSMonth.Text <= 3 And (cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" _
                     Or cmbPlan_No.Text = "148" Or cmbPlan_No.Text = "159" Or cmbPlan_No.Text = "162" Or cmbPlan_No.Text = "165" Or cmbPlan_No.Text = "167" Or cmbPlan_No.Text = "169" Or cmbPlan_No.Text = "171" Or cmbPlan_No.Text = "184" _
-                    Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91") Then
+                    Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91")) Then
                     Try
                         If objcon11Y.conL.State = ConnectionState.Closed Then
                             objcon11Y.conL.Open()
@@ -128,9 +127,9 @@ Partial Public Class frmMultiPlan
                     ' The value stored as SSV is always 90% of the surrender value computed
                     ' just above.
                     TextBox3.Text = CLng(TextBox2.Text * 90 / 100)
-                ElseIf (i <= cmbPPT.Text And txtLSMonth.Text >= 4 And cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" _
+                ElseIf (i <= cmbPPT.Text And txtLSMonth.Text >= 4 And (cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" _
                     Or cmbPlan_No.Text = "148" Or cmbPlan_No.Text = "159" Or cmbPlan_No.Text = "162" Or cmbPlan_No.Text = "165" Or cmbPlan_No.Text = "167" Or cmbPlan_No.Text = "169" Or cmbPlan_No.Text = "171" Or cmbPlan_No.Text = "184" _
-                    Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91") Then
+                    Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91")) Then
                     Try
                         If objcon11Y.conL.State = ConnectionState.Closed Then
                             objcon11Y.conL.Open()
@@ -164,8 +163,8 @@ Partial Public Class frmMultiPlan
                     TextBox4.Text = CLng((i / cmbPPT.Text * txtSA.Text) + (txtLSBonus.Text / 1000 * txtSA.Text))
                     TextBox2.Text = CLng(txtLSSFactors.Text * TextBox4.Text / 100)
                     TextBox3.Text = CLng(TextBox2.Text * 90 / 100)
-                ElseIf (i <= cmbPPT.Text And txtLSMonth.Text <= 3 And cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" _
-                    Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168") Then
+                ElseIf (i <= cmbPPT.Text And txtLSMonth.Text <= 3 And (cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" _
+                    Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168")) Then
                     Try
                         If objcon11Y.conL.State = ConnectionState.Closed Then
                             objcon11Y.conL.Open()
@@ -200,13 +199,13 @@ Partial Public Class frmMultiPlan
                     TextBox4.Text = CLng((i / cmbPPT.Text * txtSA.Text) + (txtLSBonus.Text / 1000 * txtSA.Text))
                     TextBox2.Text = CLng(txtLSSFactors.Text * TextBox4.Text / 100)
                     TextBox3.Text = CLng(TextBox2.Text * 90 / 100)
-                ElseIf (i <= cmbPPT.Text And txtLSMonth.Text >= 4 And cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" _
-                    Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168") Then
+                ElseIf (i <= cmbPPT.Text And txtLSMonth.Text >= 4 And (cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" _
+                    Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168")) Then
                     Try
                         If objcon11Y.conL.State = ConnectionState.Closed Then
                             objcon11Y.conL.Open()
                         End If
-                        cmd11Y = New OleDb.OleDbCommand("select * from BonusChart where (Plan_No=? and Terms=? and Premium_Years=" & i & ")", objcon11Y.conL)
+                        cmd11Y = New OleDb.OleDbCommand("select * from TW_BonusChart where (Plan_No=? and Terms=? and Premium_Years=" & i & ")", objcon11Y.conL)
                         cmd11Y.Parameters.AddWithValue("@Plan_No", cmbPlan_No.Text)
                         cmd11Y.Parameters.AddWithValue("@Terms", CDbl(cmbPPT.Text))
                         Dim dr11Y As OleDbDataReader = cmd11Y.ExecuteReader
@@ -287,15 +286,14 @@ Partial Public Class frmMultiPlan
                         currPremium = CInt(txtPremium.Text) * 1
                     End If
                 End If
-                ' Same tax rule as the plan 178 branch: the rate is rounded to a whole percent
-                ' before it is applied.
-                Dim currClass As Integer = currPremium * CLng(txtTaxRate.Text) / 100
+                ' Same tax rule as the plan 178 branch.
+                Dim currClass As Integer = currPremium * CDbl(txtTaxRate.Text) / 100
                 Dim currPDl As Integer = currPremium - currClass
                 Dim currBon As Integer = txtSA.Text * txtBonRate.Text / 1000 * i
 
-                If (i <= cmbPPT.Text And txtLSMonth.Text <= 3 And cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" _
+                If (i <= cmbPPT.Text And txtLSMonth.Text <= 3 And (cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" _
                     Or cmbPlan_No.Text = "148" Or cmbPlan_No.Text = "159" Or cmbPlan_No.Text = "162" Or cmbPlan_No.Text = "165" Or cmbPlan_No.Text = "167" Or cmbPlan_No.Text = "169" Or cmbPlan_No.Text = "171" Or cmbPlan_No.Text = "184" _
-                    Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91") Then
+                    Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91")) Then
                     Try
                         If objcon11Y.conL.State = ConnectionState.Closed Then
                             objcon11Y.conL.Open()
@@ -331,9 +329,9 @@ Partial Public Class frmMultiPlan
                     TextBox4.Text = CLng((i / cmbPPT.Text * txtSA.Text) + (txtLSBonus.Text / 1000 * txtSA.Text))
                     TextBox2.Text = CLng(txtLSSFactors.Text * TextBox4.Text / 100)
                     TextBox3.Text = CLng(TextBox2.Text * 90 / 100)
-                ElseIf (i <= cmbPPT.Text And txtLSMonth.Text >= 4 And cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" _
+                ElseIf (i <= cmbPPT.Text And txtLSMonth.Text >= 4 And (cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" _
                     Or cmbPlan_No.Text = "148" Or cmbPlan_No.Text = "159" Or cmbPlan_No.Text = "162" Or cmbPlan_No.Text = "165" Or cmbPlan_No.Text = "167" Or cmbPlan_No.Text = "169" Or cmbPlan_No.Text = "171" Or cmbPlan_No.Text = "184" _
-                    Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91") Then
+                    Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91")) Then
                     Try
                         If objcon11Y.conL.State = ConnectionState.Closed Then
                             objcon11Y.conL.Open()
@@ -367,8 +365,8 @@ Partial Public Class frmMultiPlan
                     TextBox4.Text = CLng((i / cmbPPT.Text * txtSA.Text) + (txtLSBonus.Text / 1000 * txtSA.Text))
                     TextBox2.Text = CLng(txtLSSFactors.Text * TextBox4.Text / 100)
                     TextBox3.Text = CLng(TextBox2.Text * 90 / 100)
-                ElseIf (i <= cmbPPT.Text And txtLSMonth.Text <= 3 And cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" _
-                    Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168") Then
+                ElseIf (i <= cmbPPT.Text And txtLSMonth.Text <= 3 And (cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" _
+                    Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168")) Then
                     Try
                         If objcon11Y.conL.State = ConnectionState.Closed Then
                             objcon11Y.conL.Open()
@@ -403,13 +401,13 @@ Partial Public Class frmMultiPlan
                     TextBox4.Text = CLng((i / cmbPPT.Text * txtSA.Text) + (txtLSBonus.Text / 1000 * txtSA.Text))
                     TextBox2.Text = CLng(txtLSSFactors.Text * TextBox4.Text / 100)
                     TextBox3.Text = CLng(TextBox2.Text * 90 / 100)
-                ElseIf (i <= cmbPPT.Text And txtLSMonth.Text >= 4 And cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" _
-                    Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168") Then
+                ElseIf (i <= cmbPPT.Text And txtLSMonth.Text >= 4 And (cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" _
+                    Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168")) Then
                     Try
                         If objcon11Y.conL.State = ConnectionState.Closed Then
                             objcon11Y.conL.Open()
                         End If
-                        cmd11Y = New OleDb.OleDbCommand("select * from BonusChart where (Plan_No=? and Terms=? and Premium_Years=" & i & ")", objcon11Y.conL)
+                        cmd11Y = New OleDb.OleDbCommand("select * from TW_BonusChart where (Plan_No=? and Terms=? and Premium_Years=" & i & ")", objcon11Y.conL)
                         cmd11Y.Parameters.AddWithValue("@Plan_No", cmbPlan_No.Text)
                         cmd11Y.Parameters.AddWithValue("@Terms", CDbl(cmbPPT.Text))
                         Dim dr11Y As OleDbDataReader = cmd11Y.ExecuteReader
@@ -477,10 +475,10 @@ Partial Public Class frmMultiPlan
                         txtMoneyBack.Text = txtSA.Text * 20 / 100
                         Dim j As Integer
                         For j = 11 To 15
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 11 Then
                                 txtRev.Text = 0
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 11 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -490,10 +488,10 @@ Partial Public Class frmMultiPlan
                         txtMoneyBack.Text = txtSA.Text * 40 / 100
                         Dim j As Integer
                         For j = 16 To 20
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 16 Then
                                 txtRev.Text = 0
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 16 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -530,9 +528,9 @@ Partial Public Class frmMultiPlan
                     ElseIf i = 15 Then
                         txtMoneyBack.Text = txtSA.Text * 15 / 100
                         For j As Integer = 11 To 15
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 11 Then
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 11 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -541,9 +539,9 @@ Partial Public Class frmMultiPlan
                     ElseIf i = 20 Then
                         txtMoneyBack.Text = txtSA.Text * 15 / 100
                         For j As Integer = 16 To 20
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 16 Then
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 16 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -552,9 +550,9 @@ Partial Public Class frmMultiPlan
                     ElseIf i = 25 Then
                         txtMoneyBack.Text = txtSA.Text * 40 / 100
                         For j As Integer = 21 To 25
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 21 Then
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 16 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -585,9 +583,9 @@ Partial Public Class frmMultiPlan
                     ElseIf i = 12 Then
                         txtMoneyBack.Text = txtSA.Text * 40 / 100
                         For j As Integer = 9 To 12
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 9 Then
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 9 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -597,9 +595,9 @@ Partial Public Class frmMultiPlan
                         ' No payout is set in this year. txtMoneyBack still holds the 0
                         ' written in year 14, so the row shows only the compounded fund.
                         For j As Integer = 13 To 15
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 13 Then
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 13 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -626,9 +624,9 @@ Partial Public Class frmMultiPlan
                     ElseIf i = 12 Then
                         txtMoneyBack.Text = txtSA.Text * 25 / 100
                         For j As Integer = 9 To 12
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 9 Then
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 9 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -637,9 +635,9 @@ Partial Public Class frmMultiPlan
                     ElseIf i = 15 Then
                         txtMoneyBack.Text = txtSA.Text * 25 / 100
                         For j As Integer = 13 To 15
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 13 Then
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 13 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -647,9 +645,9 @@ Partial Public Class frmMultiPlan
                         txtRev.Text = txtReinvestment.Text
                     ElseIf i = 20 Then
                         For j As Integer = 16 To 20
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 16 Then
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 16 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -676,9 +674,9 @@ Partial Public Class frmMultiPlan
                     ElseIf i = 12 Then
                         txtMoneyBack.Text = txtSA.Text * 20 / 100
                         For j As Integer = 9 To 12
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 9 Then
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 9 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -687,9 +685,9 @@ Partial Public Class frmMultiPlan
                     ElseIf i = 15 Then
                         txtMoneyBack.Text = txtSA.Text * 20 / 100
                         For j As Integer = 13 To 15
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 13 Then
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 13 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -698,9 +696,9 @@ Partial Public Class frmMultiPlan
                     ElseIf i = 18 Then
                         txtMoneyBack.Text = txtSA.Text * 20 / 100
                         For j As Integer = 16 To 18
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 16 Then
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 16 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -708,9 +706,9 @@ Partial Public Class frmMultiPlan
                         txtRev.Text = txtReinvestment.Text
                     ElseIf i = 25 Then
                         For j As Integer = 19 To 25
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 19 Then
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 19 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -764,9 +762,9 @@ Partial Public Class frmMultiPlan
                         txtMoneyBack.Text = txtSA.Text * 60 / 100
                         Dim j As Integer
                         For j = 11 To 15
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 11 Then
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 11 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -796,9 +794,9 @@ Partial Public Class frmMultiPlan
                         txtMoneyBack.Text = txtSA.Text * 20 / 100
                         Dim j As Integer
                         For j = 11 To 15
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 11 Then
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 11 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If
@@ -808,9 +806,9 @@ Partial Public Class frmMultiPlan
                         txtMoneyBack.Text = txtSA.Text * 40 / 100
                         Dim j As Integer
                         For j = 16 To 20
-                            Dim n As Double = Val((txtReinvestment.Text + txtMoneyBack.Text) * 8 / 100)
+                            Dim n As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If j = 16 Then
-                                txtReinvestment.Text = txtReinvestment.Text + n
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + n
                             ElseIf j > 16 Then
                                 txtReinvestment.Text = txtReinvestment.Text + Val((txtReinvestment.Text) * 8 / 100)
                             End If

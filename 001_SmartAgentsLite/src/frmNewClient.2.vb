@@ -22,15 +22,14 @@ Partial Public Class frmNewClient
             txtAge.Focus()
             Exit Sub
         End If
-        ' txtSA.Text is converted to a number for this comparison, so it must hold numeric text; a
-        ' zero or negative sum assured stops the calculation here.
-        If (txtSA.Text <= 0) Then
+        ' An empty, non-numeric, zero or negative sum assured stops the calculation here.
+        If (Not IsNumeric(txtSA.Text) OrElse txtSA.Text <= 0) Then
             MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
             txtSA.Focus()
             Exit Sub
         End If
-        ' The term text goes through the same numeric conversion; a term of 0 is rejected.
-        If (cmbTerm.Text = 0) Then
+        ' The same for the term: an empty, non-numeric or 0 term is rejected.
+        If (Not IsNumeric(cmbTerm.Text) OrElse cmbTerm.Text = 0) Then
             MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
             cmbTerm.Focus()
             Exit Sub
@@ -66,12 +65,12 @@ Partial Public Class frmNewClient
             txtAge.Focus()
             Exit Sub
         End If
-        If (txtSA.Text <= 0) Then
+        If (Not IsNumeric(txtSA.Text) OrElse txtSA.Text <= 0) Then
             MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
             txtSA.Focus()
             Exit Sub
         End If
-        If (cmbTerm.Text = 0) Then
+        If (Not IsNumeric(cmbTerm.Text) OrElse cmbTerm.Text = 0) Then
             MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
             cmbTerm.Focus()
             Exit Sub

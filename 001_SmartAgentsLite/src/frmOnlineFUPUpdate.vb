@@ -77,6 +77,8 @@ Public Class frmOnlineFUPUpdate
             sw.Close()
             FormatFile()
         Catch ex As Exception
+            If sw IsNot Nothing Then sw.Close()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -204,6 +206,7 @@ Public Class frmOnlineFUPUpdate
 
             'Then we assign the contents of that file into our string builder.
             Dim changeText As New StringBuilder(objReader.ReadToEnd())
+            objReader.Close()
 
             ' The nine Remove(0, n) calls each cut from the front, so together they drop the first
             ' 87 characters (8+14+4+5+12+7+12+9+16) before the first record line. If the leading
@@ -221,8 +224,6 @@ Public Class frmOnlineFUPUpdate
             Dim objWriter As New StreamWriter(Application.StartupPath & "\listview2.txt")
             objWriter.Write(changeText)
             objWriter.Close()
-
-            objReader.Close()
         Catch ex As Exception
         End Try
 
@@ -255,7 +256,12 @@ Public Class frmOnlineFUPUpdate
                 ' in the same folder. Hdr=No matches ColNameHeader=False there.
                 Dim importCmd = New OleDbCommand("Insert INTO [FUPDATES] select * FROM [Text;Database=" & Application.StartupPath & "\;Hdr=No].[NewData.txt]", AccessConn.con)
 
-                importCmd.ExecuteNonQuery()
+                ' A record that fails is reported and skipped; the next records still go in.
+                Try
+                    importCmd.ExecuteNonQuery()
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                End Try
                 AccessConn.con.Close()
             End While
             reader.Close()
@@ -295,7 +301,9 @@ Public Class frmOnlineFUPUpdate
             cmd11 = New System.Data.OleDb.OleDbCommand(sSql, objcon12.con)
             dr = cmd11.ExecuteReader
             If Not dr.HasRows Then
+                dr.Close()
                 objcon12.con.Close()
+                Exit Sub
             End If
 
             While dr.Read
@@ -407,9 +415,8 @@ Public Class frmOnlineFUPUpdate
         l = 0
         k = 0
         For l = 0 To ListView1.Items.Count - 1
-            ' Premium text is converted to Integer here. Non-numeric text throws and stops the
-            ' loop.
-            n = ListView1.Items(l).SubItems(6).Text
+            ' Premium text is converted to Integer here; blank or non-numeric text counts as 0.
+            n = Val(ListView1.Items(l).SubItems(6).Text)
             If objcon.con.State = ConnectionState.Closed Then
                 objcon.con.Open()
             End If

@@ -39,9 +39,9 @@ Public Class frmPlanDescription
             cmd11 = New OleDb.OleDbCommand("select * from Descript where (Plan_Name=?)", objcon12.con)
             cmd11.Parameters.AddWithValue("?", cmbPlan_Name.Text)
             dr = cmd11.ExecuteReader
-            ' With no saved row, the text box keeps whatever it already held, and that text is
-            ' what Save will insert.
+            ' With no saved row, the text box is emptied for the new description that Save inserts.
             If dr.HasRows = False Then
+                txtdescript.Text = ""
                 Button1.Enabled = True
                 Button1.Text = "Save"
             ElseIf dr.Read Then

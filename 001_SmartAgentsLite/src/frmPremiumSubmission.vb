@@ -85,6 +85,7 @@ Public Class frmPremiumSubmission
             drr.Close()
             objcon1.con.Close()
         Catch ex As Exception
+            objcon1.con.Close()
             MessageBox.Show(ex.Message)
         End Try
     End Sub

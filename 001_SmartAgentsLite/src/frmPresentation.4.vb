@@ -36,8 +36,13 @@ Partial Public Class frmPresentation
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
 
         ' Jeevan Saral premiums come straight from the basic amount and skip Faktors and the input
-        ' checks below.
+        ' checks below; only the basic amount is checked.
         If (cmbPlan_Name.Text = "Jeevan Saral") Then
+            If (Not IsNumeric(txtBasic.Text)) Then
+                MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
+                txtBasic.Focus()
+                Exit Sub
+            End If
             If (cmbMode.Text = "Yearly") Then
                 ' CLng rounds to a whole amount, e.g. a basic of 1000 gives 1000 × 1.00083 × 12 =
                 ' 12009.96, shown as 12010.
@@ -62,14 +67,14 @@ Partial Public Class frmPresentation
                 Exit Sub
             End If
 
-            If (txtSA.Text <= 0) Then
+            If (Not IsNumeric(txtSA.Text) OrElse txtSA.Text <= 0) Then
                 MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
                 txtSA.Focus()
                 Exit Sub
             End If
 
 
-            If (txtTerm.Text = 0) Then
+            If (Not IsNumeric(txtTerm.Text) OrElse txtTerm.Text = 0) Then
                 MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
                 txtTerm.Focus()
                 Exit Sub
@@ -78,7 +83,7 @@ Partial Public Class frmPresentation
 
             If (cmbMode.Text = "Select") Then
                 MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
-                txtPremium.Focus()
+                cmbMode.Focus()
                 Exit Sub
             End If
 

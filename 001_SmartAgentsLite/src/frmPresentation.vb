@@ -61,10 +61,9 @@ Partial Public Class frmPresentation
                         PYrPre = CInt(txtPremium.Text) * 1
                     End If
                 End If
-                ' The rate goes through CLng first, so a fractional rate is rounded half to even
-                ' before use (4.5 → 4). With an annual premium of 6000 and a rate of 4, tax is
-                ' 240. A zero-premium year gives tax 0.
-                Dim PTax As Integer = CInt(PYrPre * CLng(txtTaxRate.Text) / 100)
+                ' The rate is used as entered, so 4.5 stays 4.5. With an annual premium of 6000
+                ' and a rate of 4, tax is 240. A zero-premium year gives tax 0.
+                Dim PTax As Integer = CInt(PYrPre * CDbl(txtTaxRate.Text) / 100)
                 ' For example, 6000 − 240 = 5760.
                 Dim PNetP As Integer = PYrPre - PTax
                 ' Accrued bonus grows linearly with the year, including years past the premium
@@ -73,7 +72,7 @@ Partial Public Class frmPresentation
                 Dim PTermSA As Integer = CInt(txtSA.Text * CDbl(txtBonRate.Text) / 1000 * LTERM)
 
 
-                If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) <= 3 And cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" Or cmbPlan_No.Text = "148" Or cmbPlan_No.Text = "159" Or cmbPlan_No.Text = "162" Or cmbPlan_No.Text = "165" Or cmbPlan_No.Text = "167" Or cmbPlan_No.Text = "169" Or cmbPlan_No.Text = "171" Or cmbPlan_No.Text = "184" Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91" Then
+                If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) <= 3 And (cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" Or cmbPlan_No.Text = "148" Or cmbPlan_No.Text = "159" Or cmbPlan_No.Text = "162" Or cmbPlan_No.Text = "165" Or cmbPlan_No.Text = "167" Or cmbPlan_No.Text = "169" Or cmbPlan_No.Text = "171" Or cmbPlan_No.Text = "184" Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91") Then
                     Try
                         ' The state check lets a connection that an earlier failed block left open
                         ' be reused. Calling Open on an already open connection throws
@@ -140,7 +139,7 @@ Partial Public Class frmPresentation
                     ' the one before.
                     TextBox3.Text = CLng(CDbl(TextBox2.Text) * 90 / 100)
                 Else
-                    If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) >= 4 And cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" Or cmbPlan_No.Text = "148" Or cmbPlan_No.Text = "159" Or cmbPlan_No.Text = "162" Or cmbPlan_No.Text = "165" Or cmbPlan_No.Text = "167" Or cmbPlan_No.Text = "169" Or cmbPlan_No.Text = "171" Or cmbPlan_No.Text = "184" Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91" Then
+                    If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) >= 4 And (cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" Or cmbPlan_No.Text = "148" Or cmbPlan_No.Text = "159" Or cmbPlan_No.Text = "162" Or cmbPlan_No.Text = "165" Or cmbPlan_No.Text = "167" Or cmbPlan_No.Text = "169" Or cmbPlan_No.Text = "171" Or cmbPlan_No.Text = "184" Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91") Then
                         Try
                             If objcon11Y.conL.State = ConnectionState.Closed Then objcon11Y.conL.Open()
                             cmd11Y = New OleDbCommand("select * from BonusChart where (Plan_No=? and Premium_Years=?)", objcon11Y.conL)
@@ -182,7 +181,7 @@ Partial Public Class frmPresentation
                         TextBox2.Text = CLng(CDbl(txtLSSFactors.Text) * CDbl(TextBox4.Text) / 100)
                         TextBox3.Text = CLng(CDbl(TextBox2.Text) * 90 / 100)
                     Else
-                        If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) <= 3 And cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168" Then
+                        If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) <= 3 And (cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168") Then
                             Try
                                 If objcon11Y.conL.State = ConnectionState.Closed Then objcon11Y.conL.Open()
                                 ' These plans also match on term, so Terms sits between Plan_No
@@ -228,10 +227,10 @@ Partial Public Class frmPresentation
                             TextBox2.Text = CLng(CDbl(txtLSSFactors.Text) * CDbl(TextBox4.Text) / 100)
                             TextBox3.Text = CLng(CDbl(TextBox2.Text) * 90 / 100)
                         Else
-                            If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) >= 4 And cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168" Then
+                            If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) >= 4 And (cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168") Then
                                 Try
                                     If objcon11Y.conL.State = ConnectionState.Closed Then objcon11Y.conL.Open()
-                                    cmd11Y = New OleDbCommand("select * from BonusChart where (Plan_No=? and Terms=? and Premium_Years=?)", objcon11Y.conL)
+                                    cmd11Y = New OleDbCommand("select * from TW_BonusChart where (Plan_No=? and Terms=? and Premium_Years=?)", objcon11Y.conL)
                                     cmd11Y.Parameters.AddWithValue("@Plan_No", cmbPlan_No.Text)
                                     cmd11Y.Parameters.AddWithValue("@Terms", CDbl(cmbPPT.Text))
                                     cmd11Y.Parameters.AddWithValue("@Premium_Years", LTERM)
@@ -325,12 +324,12 @@ Partial Public Class frmPresentation
                         PYrPre = CInt(txtPremium.Text) * 1
                     End If
                 End If
-                Dim PTax As Integer = CInt(PYrPre * CLng(txtTaxRate.Text) / 100)
+                Dim PTax As Integer = CInt(PYrPre * CDbl(txtTaxRate.Text) / 100)
                 Dim PNetP As Integer = PYrPre - PTax
                 Dim PTermSA As Integer = CInt(txtSA.Text * CDbl(txtBonRate.Text) / 1000 * LTERM)
 
 
-                If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) <= 3 And cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" Or cmbPlan_No.Text = "148" Or cmbPlan_No.Text = "159" Or cmbPlan_No.Text = "162" Or cmbPlan_No.Text = "165" Or cmbPlan_No.Text = "167" Or cmbPlan_No.Text = "169" Or cmbPlan_No.Text = "171" Or cmbPlan_No.Text = "184" Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91" Then
+                If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) <= 3 And (cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" Or cmbPlan_No.Text = "148" Or cmbPlan_No.Text = "159" Or cmbPlan_No.Text = "162" Or cmbPlan_No.Text = "165" Or cmbPlan_No.Text = "167" Or cmbPlan_No.Text = "169" Or cmbPlan_No.Text = "171" Or cmbPlan_No.Text = "184" Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91") Then
                     Try
                         If objcon11Y.conL.State = ConnectionState.Closed Then objcon11Y.conL.Open()
                         cmd11Y = New OleDbCommand("select * from BonusChart where (Plan_No=? and Premium_Years=?)", objcon11Y.conL)
@@ -371,7 +370,7 @@ Partial Public Class frmPresentation
                     TextBox2.Text = CLng(CDbl(txtLSSFactors.Text) * CDbl(TextBox4.Text) / 100)
                     TextBox3.Text = CLng(CDbl(TextBox2.Text) * 90 / 100)
                 Else
-                    If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) >= 4 And cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" Or cmbPlan_No.Text = "148" Or cmbPlan_No.Text = "159" Or cmbPlan_No.Text = "162" Or cmbPlan_No.Text = "165" Or cmbPlan_No.Text = "167" Or cmbPlan_No.Text = "169" Or cmbPlan_No.Text = "171" Or cmbPlan_No.Text = "184" Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91" Then
+                    If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) >= 4 And (cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" Or cmbPlan_No.Text = "148" Or cmbPlan_No.Text = "159" Or cmbPlan_No.Text = "162" Or cmbPlan_No.Text = "165" Or cmbPlan_No.Text = "167" Or cmbPlan_No.Text = "169" Or cmbPlan_No.Text = "171" Or cmbPlan_No.Text = "184" Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91") Then
                         Try
                             If objcon11Y.conL.State = ConnectionState.Closed Then objcon11Y.conL.Open()
                             cmd11Y = New OleDbCommand("select * from BonusChart where (Plan_No=? and Premium_Years=?)", objcon11Y.conL)
@@ -413,7 +412,7 @@ Partial Public Class frmPresentation
                         TextBox2.Text = CLng(CDbl(txtLSSFactors.Text) * CDbl(TextBox4.Text) / 100)
                         TextBox3.Text = CLng(CDbl(TextBox2.Text) * 90 / 100)
                     Else
-                        If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) <= 3 And cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168" Then
+                        If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) <= 3 And (cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168") Then
                             Try
                                 If objcon11Y.conL.State = ConnectionState.Closed Then objcon11Y.conL.Open()
                                 cmd11Y = New OleDbCommand("select * from TW_BonusChart where (Plan_No=? and Terms=? and Premium_Years=?)", objcon11Y.conL)
@@ -455,10 +454,10 @@ Partial Public Class frmPresentation
                             TextBox2.Text = CLng(CDbl(txtLSSFactors.Text) * CDbl(TextBox4.Text) / 100)
                             TextBox3.Text = CLng(CDbl(TextBox2.Text) * 90 / 100)
                         Else
-                            If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) >= 4 And cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168" Then
+                            If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) >= 4 And (cmbPlan_No.Text = "106" Or cmbPlan_No.Text = "107" Or cmbPlan_No.Text = "108" Or cmbPlan_No.Text = "75" Or cmbPlan_No.Text = "93" Or cmbPlan_No.Text = "160" Or cmbPlan_No.Text = "149" Or cmbPlan_No.Text = "178" Or cmbPlan_No.Text = "168") Then
                                 Try
                                     If objcon11Y.conL.State = ConnectionState.Closed Then objcon11Y.conL.Open()
-                                    cmd11Y = New OleDbCommand("select * from BonusChart where (Plan_No=? and Terms=? and Premium_Years=?)", objcon11Y.conL)
+                                    cmd11Y = New OleDbCommand("select * from TW_BonusChart where (Plan_No=? and Terms=? and Premium_Years=?)", objcon11Y.conL)
                                     cmd11Y.Parameters.AddWithValue("@Plan_No", cmbPlan_No.Text)
                                     cmd11Y.Parameters.AddWithValue("@Terms", CDbl(cmbPPT.Text))
                                     cmd11Y.Parameters.AddWithValue("@Premium_Years", LTERM)
@@ -539,7 +538,7 @@ Partial Public Class frmPresentation
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 11 Then
                                 txtRev.Text = 0
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 11 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -551,7 +550,7 @@ Partial Public Class frmPresentation
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 16 Then
                                 txtRev.Text = 0
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 16 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -582,7 +581,7 @@ Partial Public Class frmPresentation
                         For RYear As Integer = 11 To 15
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 11 Then
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 11 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -593,7 +592,7 @@ Partial Public Class frmPresentation
                         For RYear As Integer = 16 To 20
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 16 Then
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 16 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -604,7 +603,7 @@ Partial Public Class frmPresentation
                         For RYear As Integer = 21 To 25
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 21 Then
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 16 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -635,7 +634,7 @@ Partial Public Class frmPresentation
                         For RYear As Integer = 9 To 12
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 9 Then
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 9 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -648,7 +647,7 @@ Partial Public Class frmPresentation
                         For RYear As Integer = 13 To 15
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 13 Then
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 13 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -679,7 +678,7 @@ Partial Public Class frmPresentation
                         For RYear As Integer = 9 To 12
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 9 Then
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 9 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -690,7 +689,7 @@ Partial Public Class frmPresentation
                         For RYear As Integer = 13 To 15
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 13 Then
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 13 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -702,7 +701,7 @@ Partial Public Class frmPresentation
                         For RYear As Integer = 16 To 20
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 16 Then
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 16 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -733,7 +732,7 @@ Partial Public Class frmPresentation
                         For RYear As Integer = 9 To 12
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 9 Then
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 9 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -744,7 +743,7 @@ Partial Public Class frmPresentation
                         For RYear As Integer = 13 To 15
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 13 Then
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 13 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -755,7 +754,7 @@ Partial Public Class frmPresentation
                         For RYear As Integer = 16 To 18
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 16 Then
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 16 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -767,7 +766,7 @@ Partial Public Class frmPresentation
                         For RYear As Integer = 19 To 25
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 19 Then
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 19 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -822,7 +821,7 @@ Partial Public Class frmPresentation
                         For RYear As Integer = 11 To 15
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 11 Then
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 11 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -851,7 +850,7 @@ Partial Public Class frmPresentation
                         For RYear As Integer = 11 To 15
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 11 Then
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 11 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If
@@ -862,7 +861,7 @@ Partial Public Class frmPresentation
                         For RYear As Integer = 16 To 20
                             Dim RInt As Double = Val((CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text)) * 8 / 100)
                             If RYear = 16 Then
-                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + RInt
+                                txtReinvestment.Text = CDbl(txtReinvestment.Text) + CDbl(txtMoneyBack.Text) + RInt
                             ElseIf RYear > 16 Then
                                 txtReinvestment.Text = CDbl(txtReinvestment.Text) + Val(CDbl(txtReinvestment.Text) * 8 / 100)
                             End If

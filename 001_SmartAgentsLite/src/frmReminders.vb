@@ -69,15 +69,13 @@ Public Class frmReminders
                 ' The first column comes from Event, and the subitems follow in the column order
                 ' of the designer, so both orders must change together.
                 Dim lvi As New System.Windows.Forms.ListViewItem(dr("Event").ToString)
-                ' The fields are converted to text implicitly, and a null field fails that
-                ' conversion. The catch below then shows the message, and the rows added so far
-                ' stay in the list.
-                lvi.SubItems.Add(dr("Event_Type"))
-                lvi.SubItems.Add(dr("Contact_Person")) 'add a subitem
-                lvi.SubItems.Add(dr("Contact_Number")) 'add a subitem
-                lvi.SubItems.Add(dr("Time")) 'add a subitem
+                ' The text fields go through ToString, so an empty (null) field shows as blank.
+                lvi.SubItems.Add(dr("Event_Type").ToString)
+                lvi.SubItems.Add(dr("Contact_Person").ToString) 'add a subitem
+                lvi.SubItems.Add(dr("Contact_Number").ToString) 'add a subitem
+                lvi.SubItems.Add(dr("Time").ToString) 'add a subitem
                 lvi.SubItems.Add(dr("Dato")) 'add a subitem
-                lvi.SubItems.Add(dr("Details")) 'add a subitem
+                lvi.SubItems.Add(dr("Details").ToString) 'add a subitem
                 ListView1.Items.Add(lvi) 'add the item
             End While
 
@@ -90,7 +88,7 @@ Public Class frmReminders
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
-
+            objcon12.con.Close()
         End Try
     End Sub
 
@@ -141,7 +139,7 @@ Public Class frmReminders
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
-
+            objcon121.con.Close()
         End Try
     End Sub
 
@@ -173,26 +171,29 @@ Public Class frmReminders
         End Try
     End Sub
 
-    ''' <summary>
-    ''' This method has no Try block, so a database error here reaches the Load handler.
-    ''' </summary>
     Public Sub FillListView4(ByVal ListView4 As ListView)
-        objPlayer.Stop()
-        ListView4.Items.Clear()
-        ' Same month rule as the due premium list, applied to the years column.
-        sSqlslx = "SELECT * from MoneyBack Where DATEDIFF('m', Date(), years) =0"
-        If objcon1211.con.State = ConnectionState.Closed Then objcon1211.con.Open()
-        cmd11111 = New OleDbCommand(sSqlslx, objcon1211.con)
-        dr121 = cmd11111.ExecuteReader
-        While dr121.Read
-            Dim lvi As New System.Windows.Forms.ListViewItem(dr121("policyno").ToString)
-            lvi.SubItems.Add(dr121("years"))
-            lvi.SubItems.Add(dr121("moneyback"))
-            lvi.SubItems.Add(dr121("reinvestment"))
-            ListView4.Items.Add(lvi)
-        End While
-        dr121.Close()
-        objcon1211.con.Close()
+        Try
+            objPlayer.Stop()
+            ListView4.Items.Clear()
+            ' Same month rule as the due premium list, applied to the years column.
+            sSqlslx = "SELECT * from MoneyBack Where DATEDIFF('m', Date(), years) =0"
+            If objcon1211.con.State = ConnectionState.Closed Then objcon1211.con.Open()
+            cmd11111 = New OleDbCommand(sSqlslx, objcon1211.con)
+            dr121 = cmd11111.ExecuteReader
+            While dr121.Read
+                Dim lvi As New System.Windows.Forms.ListViewItem(dr121("policyno").ToString)
+                lvi.SubItems.Add(dr121("years"))
+                lvi.SubItems.Add(dr121("moneyback"))
+                lvi.SubItems.Add(dr121("reinvestment"))
+                ListView4.Items.Add(lvi)
+            End While
+            dr121.Close()
+            objcon1211.con.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            objcon1211.con.Close()
+        End Try
     End Sub
 
 End Class

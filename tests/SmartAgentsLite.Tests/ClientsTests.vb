@@ -56,8 +56,13 @@ Public Class ClientsTests
         f.txtAge.Text = "30"
         f.txtSA.Text = "0"
         f.Button7.PerformClick()
+        f.txtSA.Text = ""
+        f.Button7.PerformClick()
+        f.txtSA.Text = "100000"
+        f.cmbTerm.Text = ""
+        f.Button7.PerformClick()
         Ui.Pump()
-        Assert.Equal(2, Ui.Boxes.Where(Function(b) b = "Please fill data properly").Count())
+        Assert.Equal(4, Ui.Boxes.Where(Function(b) b = "Please fill data properly").Count())
         Assert.Equal("0", f.txtPremium.Text)
         f.Close()
     End Sub

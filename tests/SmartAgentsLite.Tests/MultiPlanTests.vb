@@ -53,7 +53,7 @@ Public Class MultiPlanTests
     End Sub
 
     <Fact>
-    Public Sub AddWithoutAgeShowsMessage()
+    Public Sub AddWithoutAgeSumOrBasicShowsMessage()
         Ui.ResetDB()
         Dim f As New frmMultiPlan
         f.Show()
@@ -64,9 +64,24 @@ Public Class MultiPlanTests
         f.txtSA.Text = "100000"
         f.cmbMode.Text = "Yearly"
         f.Button5.PerformClick()
-        Assert.Contains("Please fill data properly", Ui.Boxes)
-        f.Close()
+        ' The client's 30th birthday is tomorrow: 29.
+        f.dtpDOB.Value = Today.AddYears(-30).AddDays(1)
+        Assert.Equal("29", f.txtAge.Text)
+        f.txtSA.Text = ""
+        f.Button5.PerformClick()
+        f.cmbPlan_Name.Text = "Jeevan Saral"
+        f.Button5.PerformClick()
+        Assert.Equal(3, Ui.Boxes.FindAll(Function(b) b = "Please fill data properly").Count)
+        Assert.Equal("0", f.TextBox1.Text)
         Assert.Equal(0, Ui.Rows("select * from mpQuotations").Rows.Count)
+        ' New left the bonus and tax rates at 0, so the plan is added without them.
+        f.cmbPlan_Name.Text = "Endowment Assurance"
+        f.txtTerm.Text = "10"
+        f.txtSA.Text = "100000"
+        f.Button5.PerformClick()
+        Assert.Equal("1", f.TextBox1.Text)
+        f.Close()
+        Assert.Equal(1, Ui.Rows("select * from mpQuotations").Rows.Count)
     End Sub
 
     <Fact>
@@ -114,12 +129,18 @@ Public Class MultiPlanTests
             f.txtSA.Text = "100000"
             f.cmbMode.Text = "Yearly"
             f.txtBonRate.Text = "0"
-            f.txtTaxRate.Text = "0"
+            f.txtTaxRate.Text = "4.5"
             f.Button5.PerformClick()
         Next
         f.Button1.PerformClick()
         f.Close()
         ' Each plan's 20000 paid in year 10 grows at 8% for five years: 29386.56.
         Assert.Equal(2 * 29386.56, CDbl(Ui.Rows("select SUMRE from mpRecords where Ages=40").Rows(0)(0)), 2)
+        ' The year-15 payout joins the fund, and both grow five more years.
+        Assert.Equal(2 * 49386.56 * 1.08 ^ 5, CDbl(Ui.Rows("select SUMRE from mpRecords where Ages=45").Rows(0)(0)), 1)
+        ' No surrender value after the 15 premium years; the tax is 4.5% of the premium.
+        Assert.Equal(0.0, CDbl(Ui.Rows("select Siren from mpRecords where Ages=46").Rows(0)(0)))
+        Dim year1 As DataRow = Ui.Rows("select SUMPREMIUM, SUMTAX from mpRecords where Ages=31").Rows(0)
+        Assert.Equal(2 * Math.Round(CDbl(year1(0)) / 2 * 0.045), CDbl(year1(1)))
     End Sub
 End Class

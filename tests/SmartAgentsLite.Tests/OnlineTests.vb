@@ -117,6 +117,10 @@ Public Class OnlineTests
         Next
         f.Button3.PerformClick()
         Assert.Equal(2, f.ListView1.Items.Count)
+        ' Capture with no page loaded says so.
+        Dim shown As Integer = Ui.Boxes.Count
+        f.Button5.PerformClick()
+        Assert.Equal(shown + 1, Ui.Boxes.Count)
         f.Close()
         Assert.Equal(2, Ui.Rows("select * from FUPDATES").Rows.Count)
         Assert.Equal(#2/28/2027#, CDate(Ui.Rows("select fup from Customers where policy_no='101'").Rows(0)(0)))

@@ -62,11 +62,14 @@ Public Class RemindersTests
         Dim mb As String = "insert into MoneyBack (counter, policyno, years, moneyback, reinvestment) values ('1', ?, ?, '10000', '0')"
         Exec(mb, "101", Today)
         Exec(mb, "102", Today.AddMonths(-1))
+        Exec("insert into Reminder (Event, Dato) values ('Birthday', ?)", Today)
 
         Dim list As New frmReminders
         list.Show()
         Ui.Pump()
         Assert.Empty(Ui.Boxes)
+        ' A reminder with empty fields is listed all the same.
+        Assert.Equal({"Birthday"}, list.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
         Assert.Equal({"101"}, list.ListView2.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
         Assert.Equal({"102"}, list.ListView3.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
         Assert.Equal({"101"}, list.ListView4.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())

@@ -64,10 +64,44 @@ Public Class SinglePlanTests
         f.Button5.PerformClick()
         Assert.Equal("0", f.txtPremium.Text)
         f.Button1.PerformClick()
+        ' An empty sum assured, an empty term, and Jeevan Saral with an empty basic amount.
+        f.txtAge.Text = "30"
+        f.txtSA.Text = ""
+        f.Button5.PerformClick()
+        f.txtSA.Text = "100000"
+        f.txtTerm.Text = ""
+        f.Button5.PerformClick()
+        f.cmbPlan_Name.Text = "Jeevan Saral"
+        f.txtBasic.Text = ""
+        f.Button5.PerformClick()
         f.Close()
-        Assert.Equal({"Please fill data properly", "Please fill data properly"}, Ui.Boxes.ToArray())
+        Assert.Equal(Enumerable.Repeat("Please fill data properly", 5), Ui.Boxes)
         Assert.Equal(0, Ui.Rows("select * from Qdata").Rows.Count)
         Assert.Equal(0, Ui.Rows("select * from Quotation").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub MoneyBackPlanReinvestsEachPayout()
+        Ui.ResetDB()
+        Dim f As New frmPresentation
+        f.Show()
+        f.txtCName.Text = "Ravi Kumar"
+        f.txtAge.Text = "30"
+        f.cmbPlan_Name.Text = "Money Back 20 Years"
+        f.txtTerm.Text = "20"
+        f.cmbMode.Text = "Yearly"
+        f.txtBonRate.Text = "40"
+        f.txtTaxRate.Text = "4.5"
+        f.txtSA.Text = "100000"
+        f.Button5.PerformClick()
+        f.Button1.PerformClick()
+        f.Close()
+        Dim q As DataTable = Ui.Rows("select * from Qdata order by Counter")
+        Assert.Equal(Math.Round(CDbl(q.Rows(0)("Premium")) * 0.045), CDbl(q.Rows(0)("Tax_Saved")))
+        ' The year-15 payout joins the year-10 fund (29386.56), and both grow at 8% for five years.
+        Assert.Equal(49386.56 * 1.08 ^ 5, CDbl(q.Rows(14)("Reinvestment")), 1)
+        ' No surrender value after the 15 premium years.
+        Assert.Equal(0.0, CDbl(q.Rows(15)("Surrender")))
     End Sub
 
     <Fact>
@@ -109,6 +143,11 @@ Public Class SinglePlanTests
         Assert.Equal("Update", f.Button1.Text)
         f.txtdescript.Text = "Monthly basic premium plan."
         f.Button1.PerformClick()
+        ' A plan with no description yet starts from an empty box.
+        f.cmbPlan_Name.Text = "Child Plan"
+        f.Button5.PerformClick()
+        Assert.Equal("Save", f.Button1.Text)
+        Assert.Equal("", f.txtdescript.Text)
         f.Close()
         Assert.Equal("Monthly basic premium plan.", Ui.Rows("select Description from Descript where Plan_Name='Jeevan Saral'").Rows(0)(0))
     End Sub
