@@ -5,14 +5,14 @@
 Public Class SinglePlanTests
 
     ''' <summary>Fills the form as a user does, calculates and saves; returns the shown premium.</summary>
-    Private Shared Function MakePresentation(ByVal f As frmPresentation, ByVal plan As String, ByVal term As String, ByVal basicOrSA As String) As String
+    Private Shared Function MakePresentation(ByVal f As frmPresentation, ByVal plan As String, ByVal term As String, ByVal basicOrSA As String, Optional ByVal taxRate As String = "10") As String
         f.txtCName.Text = "Ravi Kumar"
         f.txtAge.Text = "30"
         f.cmbPlan_Name.Text = plan
         f.txtTerm.Text = term
         f.cmbMode.Text = "Yearly"
         f.txtBonRate.Text = "40"
-        f.txtTaxRate.Text = "10"
+        f.txtTaxRate.Text = taxRate
         If plan = "Jeevan Saral" Then f.txtBasic.Text = basicOrSA Else f.txtSA.Text = basicOrSA
         f.Button5.PerformClick()
         Dim premium As String = f.txtPremium.Text
@@ -85,16 +85,7 @@ Public Class SinglePlanTests
         Ui.ResetDB()
         Dim f As New frmPresentation
         f.Show()
-        f.txtCName.Text = "Ravi Kumar"
-        f.txtAge.Text = "30"
-        f.cmbPlan_Name.Text = "Money Back 20 Years"
-        f.txtTerm.Text = "20"
-        f.cmbMode.Text = "Yearly"
-        f.txtBonRate.Text = "40"
-        f.txtTaxRate.Text = "4.5"
-        f.txtSA.Text = "100000"
-        f.Button5.PerformClick()
-        f.Button1.PerformClick()
+        MakePresentation(f, "Money Back 20 Years", "20", "100000", "4.5")
         f.Close()
         Dim q As DataTable = Ui.Rows("select * from Qdata order by Counter")
         Assert.Equal(Math.Round(CDbl(q.Rows(0)("Premium")) * 0.045), CDbl(q.Rows(0)("Tax_Saved")))
