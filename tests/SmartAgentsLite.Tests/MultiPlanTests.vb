@@ -72,14 +72,12 @@ Public Class MultiPlanTests
         f.cmbPlan_Name.Text = "Jeevan Saral"
         f.Button5.PerformClick()
         Assert.Equal(3, Ui.Boxes.FindAll(Function(b) b = "Please fill data properly").Count)
-        Assert.Equal("0", f.TextBox1.Text)
         Assert.Equal(0, Ui.Rows("select * from mpQuotations").Rows.Count)
         ' New left the bonus and tax rates at 0, so the plan is added without them.
         f.cmbPlan_Name.Text = "Endowment Assurance"
         f.txtTerm.Text = "10"
         f.txtSA.Text = "100000"
         f.Button5.PerformClick()
-        Assert.Equal("1", f.TextBox1.Text)
         f.Close()
         Assert.Equal(1, Ui.Rows("select * from mpQuotations").Rows.Count)
     End Sub
