@@ -723,7 +723,7 @@ Module PlanFigures
     ''' PremiumRates into txtMainFactors, with the yearly and half-yearly rebates in percent. If no
     ''' row matches, the three boxes keep what they held before.
     ''' </summary>
-    Friend Sub Faktors(ByVal planNo As String, ByVal age As String, ByVal term As String, ByVal txtMainFactors As Control, ByVal txtYRebate As Control, ByVal txtHyRebate As Control)
+    Friend Sub Factors(ByVal planNo As String, ByVal age As String, ByVal term As String, ByVal txtMainFactors As Control, ByVal txtYRebate As Control, ByVal txtHyRebate As Control)
         Dim dr16 As OleDb.OleDbDataReader
         Try
             If objcon16.conL.State = ConnectionState.Closed Then

@@ -269,9 +269,9 @@ Partial Public Class frmCalc
 
     ''' <summary>
     ''' The yearly rate per thousand and the mode rebates for plan, age and term from PremiumRates
-    ''' (Faktors). False when the table has no rate for them.
+    ''' (Factors). False when the table has no rate for them.
     ''' </summary>
-    Private Function Faktors() As Boolean
+    Private Function Factors() As Boolean
         txtMainFactors.Text = 0
         txtYRebate.Text = 0
         txtHyRebate.Text = 0
@@ -286,7 +286,7 @@ Partial Public Class frmCalc
                 txtMainFactors.Text = REC13("Factors")
                 txtYRebate.Text = IIf(IsDBNull(REC13("Y_Rebate")), 0, REC13("Y_Rebate"))
                 txtHyRebate.Text = IIf(IsDBNull(REC13("HY_Rebate")), 0, REC13("HY_Rebate"))
-                Faktors = True
+                Factors = True
             End If
             REC13.Close()
             objcon13.conL.Close()
@@ -320,7 +320,7 @@ Partial Public Class frmCalc
             MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
             Exit Sub
         End If
-        If Faktors() = False Then
+        If Factors() = False Then
             MsgBox("No premium rate for this plan, age and term", MsgBoxStyle.Information, "Information")
             Exit Sub
         End If

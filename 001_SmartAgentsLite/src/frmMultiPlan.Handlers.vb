@@ -44,7 +44,7 @@ Partial Public Class frmMultiPlan
 
     Private Sub txtAge_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAge.TextChanged
         If txtAge.Text = "" Then Exit Sub
-        Faktors()
+        Factors()
     End Sub
 
     Private Sub txtTerm_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTerm.TextChanged
@@ -194,7 +194,7 @@ Partial Public Class frmMultiPlan
             End If
 
         Else
-            Faktors()
+            Factors()
             If txtAge.Text = "" Then
                 MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
                 txtAge.Focus()

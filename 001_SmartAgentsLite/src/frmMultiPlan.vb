@@ -1016,8 +1016,8 @@ Partial Public Class frmMultiPlan
     ''' Reads the plan's yearly premium per thousand for the entry age and term, with its yearly and
     ''' half-yearly rebates in percent. With no matching row the boxes keep what they held.
     ''' </summary>
-    Private Sub Faktors()
-        PlanFigures.Faktors(cmbPlan_No.Text, txtAge.Text, txtTerm.Text, txtMainFactors, txtYRebate, txtHyRebate)
+    Private Sub Factors()
+        PlanFigures.Factors(cmbPlan_No.Text, txtAge.Text, txtTerm.Text, txtMainFactors, txtYRebate, txtHyRebate)
     End Sub
 
     ''' <summary>

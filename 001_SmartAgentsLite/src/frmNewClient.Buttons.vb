@@ -14,7 +14,7 @@ Partial Public Class frmNewClient
         If txtAge.Text = "" Then
             Exit Sub
         End If
-        Faktors()
+        Factors()
     End Sub
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If (txtAge.Text = "") Then
@@ -58,7 +58,7 @@ Partial Public Class frmNewClient
 
         ' Unlike Button6, factors are recalculated before validation, so this runs even when a
         ' later check fails.
-        Faktors()
+        Factors()
 
         If (txtAge.Text = "") Then
             MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")

@@ -91,8 +91,8 @@ Partial Public Class frmNewClient
     ''' PremiumRates into txtMainFactors, with the yearly and half-yearly rebates in percent. If no
     ''' row matches, the three boxes keep what they held before.
     ''' </summary>
-    Private Sub Faktors()
-        PlanFigures.Faktors(cmbPlan_Name.Text, txtAge.Text, cmbTerm.Text, txtMainFactors, txtYRebate, txtHyRebate)
+    Private Sub Factors()
+        PlanFigures.Factors(cmbPlan_Name.Text, txtAge.Text, cmbTerm.Text, txtMainFactors, txtYRebate, txtHyRebate)
     End Sub
     ''' <summary>
     ''' Writes the large-sum rebate for the plan in cmbPlan_Name into txtB, as frmPresentation does.

@@ -13,7 +13,7 @@ Partial Public Class frmPresentation
         If (txtAge.Text = "") Then
 
         Else
-            Faktors()
+            Factors()
         End If
     End Sub
 
@@ -35,7 +35,7 @@ Partial Public Class frmPresentation
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
 
-        ' Jeevan Saral premiums come straight from the basic amount and skip Faktors and the input
+        ' Jeevan Saral premiums come straight from the basic amount and skip Factors and the input
         ' checks below; only the basic amount is checked.
         If (cmbPlan_Name.Text = "Jeevan Saral") Then
             If (Not IsNumeric(txtBasic.Text)) Then
@@ -59,8 +59,8 @@ Partial Public Class frmPresentation
                 txtPremium.Text = CLng(txtBasic.Text * 1.02083)
             End If
         Else
-            ' Faktors runs before the checks, so it runs even when the inputs are then rejected.
-            Call Faktors()
+            ' Factors runs before the checks, so it runs even when the inputs are then rejected.
+            Call Factors()
             If (txtAge.Text = "") Then
                 MsgBox("Please fill data properly", MsgBoxStyle.Information, "Information")
                 txtAge.Focus()

@@ -1090,8 +1090,8 @@ Partial Public Class frmPresentation
     ''' The yearly premium per thousand for plan, age and term into txtMainFactors, with the yearly
     ''' and half-yearly rebates. No matching rate leaves the boxes as they were.
     ''' </summary>
-    Private Sub Faktors()
-        PlanFigures.Faktors(cmbPlan_No.Text, txtAge.Text, txtTerm.Text, txtMainFactors, txtYRebate, txtHyRebate)
+    Private Sub Factors()
+        PlanFigures.Factors(cmbPlan_No.Text, txtAge.Text, txtTerm.Text, txtMainFactors, txtYRebate, txtHyRebate)
     End Sub
 
     ''' <summary>
