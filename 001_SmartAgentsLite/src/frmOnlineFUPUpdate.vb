@@ -63,7 +63,7 @@ Public Class frmOnlineFUPUpdate
     ''' Writes the text of every td with class commonTableBorder, one per line. Only the page
     ''' currently shown in the browser is captured, and it then goes on to FormatFile.
     ''' </summary>
-    Private Sub lopp()
+    Private Sub ReadPageCells()
         Dim sw As StreamWriter
         Try
             sw = File.CreateText(Application.StartupPath & "\listview.txt")
@@ -84,7 +84,7 @@ Public Class frmOnlineFUPUpdate
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Me.Cursor = Cursors.WaitCursor
-        lopp()
+        ReadPageCells()
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -94,7 +94,7 @@ Public Class frmOnlineFUPUpdate
         UpdateDatabase()
     End Sub
 
-    Private Sub one()
+    Private Sub LastPage()
         ' The status label mirrors WebBrowser.StatusText (see Timer1_Tick). Only a blank status or
         ' "Done" counts as idle.
         If ToolStripStatusLabel1.Text = "" Or ToolStripStatusLabel1.Text = "Done" Then
@@ -117,7 +117,7 @@ Public Class frmOnlineFUPUpdate
 
     End Sub
 
-    Private Sub two()
+    Private Sub FirstPage()
         If ToolStripStatusLabel1.Text = "" Or ToolStripStatusLabel1.Text = "Done" Then
             ' Returns to the first page with "|<" only when more than one page was counted.
             If TextBox3.Text > 1 Then
@@ -177,9 +177,6 @@ Public Class frmOnlineFUPUpdate
 
     Private Sub UpdateDatabase()
         Dim l As Integer
-        Dim k As Integer
-        l = 0
-        k = 0
         For l = 0 To ListView1.Items.Count - 1
             If objcon.con.State = ConnectionState.Closed Then
                 objcon.con.Open()
@@ -246,9 +243,9 @@ Public Class frmOnlineFUPUpdate
                 Dim sLine As String = String.Join(Chr(9), anarray)
                 ' This opens without append, so NewData.txt holds exactly one record when it is
                 ' imported. The INSERT after it then adds one row per loop pass.
-                Dim outREader = New System.IO.StreamWriter(Application.StartupPath & "\NewData.txt")
-                outREader.WriteLine(sLine)
-                outREader.Close()
+                Dim outWriter = New System.IO.StreamWriter(Application.StartupPath & "\NewData.txt")
+                outWriter.WriteLine(sLine)
+                outWriter.Close()
 
                 'Import it
                 If AccessConn.con.State = ConnectionState.Closed Then AccessConn.con.Open()
@@ -376,8 +373,8 @@ Public Class frmOnlineFUPUpdate
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        one()
-        two()
+        LastPage()
+        FirstPage()
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
@@ -402,7 +399,7 @@ Public Class frmOnlineFUPUpdate
     End Sub
 
     ''' <summary>
-    ''' Timer1 runs from startup and feeds the idle check used by one, two and NextPage.
+    ''' Timer1 runs from startup and feeds the idle check used by LastPage, FirstPage and NextPage.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ToolStripStatusLabel1.Text = WebBrowser1.StatusText
@@ -410,10 +407,7 @@ Public Class frmOnlineFUPUpdate
 
     Private Sub InsertPolicy()
         Dim l As Integer
-        Dim k As Integer
         Dim n As Integer
-        l = 0
-        k = 0
         For l = 0 To ListView1.Items.Count - 1
             ' Premium text is converted to Integer here; blank or non-numeric text counts as 0.
             n = Val(ListView1.Items(l).SubItems(6).Text)
@@ -431,7 +425,7 @@ Public Class frmOnlineFUPUpdate
             cmd1.Parameters.AddWithValue("@p5", ListView1.Items(l).SubItems(4).Text)
             cmd1.Parameters.AddWithValue("@p6", ListView1.Items(l).SubItems(4).Text)
             cmd1.Parameters.AddWithValue("@p7", ListView1.Items(l).SubItems(5).Text)
-            cmd1.Parameters.AddWithValue("@p8", CStr(Math.Floor(n)))
+            cmd1.Parameters.AddWithValue("@p8", CStr(n))
             cmd1.Parameters.AddWithValue("@p9", CStr(Today))
             cmd1.Parameters.AddWithValue("@p10", ListView1.Items(l).SubItems(7).Text)
             cmd1.Parameters.AddWithValue("@p11", CStr(Today))

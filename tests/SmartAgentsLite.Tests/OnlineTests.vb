@@ -105,7 +105,7 @@ Public Class OnlineTests
     Public Sub FupCellDumpUpdatesClients()
         Ui.ResetDB()
         AddClients()
-        ' What lopp writes from the page on Windows: 87 characters of headings, then ten cells a policy.
+        ' What ReadPageCells writes from the page on Windows: 87 characters of headings, then ten cells a policy.
         File.WriteAllText(Path.Combine(Application.StartupPath, "listview.txt"), New String("x"c, 85) & vbCrLf & String.Join(vbCrLf, {
             "1", "101", "Asha Rao", "814", "20", "100000", "5000", "28/02/2027", "28/02/2020", "250",
             "2", "102", "Vijay Shah", "815", "15", "200000", "7000", "15/03/2027", "15/03/2021", "350"}) & vbCrLf)
