@@ -64,8 +64,8 @@ Partial Public Class frmMultiPlan
                 ' The tax rate is used as entered; the Integer result is rounded. For example,
                 ' a monthly premium of 1500 gives 18000 a year. At rate 4.5 that gives 810 tax
                 ' and 17190 net; at rate 5 it gives 900 and 17100.
-                Dim currClass As Integer = currPremium * CDbl(txtTaxRate.Text) / 100
-                Dim currPDl As Integer = currPremium - currClass
+                Dim currTax As Integer = currPremium * CDbl(txtTaxRate.Text) / 100
+                Dim currNetPremium As Integer = currPremium - currTax
                 ' Bonus is a rate per thousand of SA, accrued in a straight line by year and
                 ' rounded into an Integer. For example, SA 100000 at rate 45 gives 4500 a
                 ' year, so 13500 in year 3. Very large SA values overflow Integer and throw.
@@ -245,7 +245,7 @@ Partial Public Class frmMultiPlan
                 ' leading ? takes txtQuotNo. The VALUES list has no column names, so it must
                 ' follow mpTemp's column order exactly: quotation, year, date, age, premium,
                 ' tax, net premium, bonus, money back, rev, SV, SSV.
-                cmd2 = New OleDbCommand("INSERT INTO mpTemp VALUES(?," & i & ",'" & currDate & "','" & currAge & "','" & currPremium & "','" & currClass & "','" & currPDl & "','" & currBon & "',?,?,?,?)", objcon2.con)
+                cmd2 = New OleDbCommand("INSERT INTO mpTemp VALUES(?," & i & ",'" & currDate & "','" & currAge & "','" & currPremium & "','" & currTax & "','" & currNetPremium & "','" & currBon & "',?,?,?,?)", objcon2.con)
                 cmd2.Parameters.AddWithValue("@QuotNo", txtQuotNo.Text)
                 cmd2.Parameters.AddWithValue("@MoneyBack", txtMoneyBack.Text)
                 cmd2.Parameters.AddWithValue("@Rev", txtRev.Text)
@@ -287,8 +287,8 @@ Partial Public Class frmMultiPlan
                     End If
                 End If
                 ' Same tax rule as the plan 178 branch.
-                Dim currClass As Integer = currPremium * CDbl(txtTaxRate.Text) / 100
-                Dim currPDl As Integer = currPremium - currClass
+                Dim currTax As Integer = currPremium * CDbl(txtTaxRate.Text) / 100
+                Dim currNetPremium As Integer = currPremium - currTax
                 Dim currBon As Integer = txtSA.Text * txtBonRate.Text / 1000 * i
 
                 If (i <= cmbPPT.Text And txtLSMonth.Text <= 3 And (cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" _
@@ -945,7 +945,7 @@ Partial Public Class frmMultiPlan
                 ' Same positional rules as the plan 178 insert. Parameter order must match the
                 ' ? marks, and the values must follow mpTemp's column order. currDate is
                 ' turned into text in the current culture's date format.
-                cmd2 = New OleDbCommand("INSERT INTO mpTemp VALUES(?,'" & i & "','" & currDate & "','" & currAge & "','" & currPremium & "','" & currClass & "','" & currPDl & "','" & currBon & "',?,?,?,?)", objcon2.con)
+                cmd2 = New OleDbCommand("INSERT INTO mpTemp VALUES(?,'" & i & "','" & currDate & "','" & currAge & "','" & currPremium & "','" & currTax & "','" & currNetPremium & "','" & currBon & "',?,?,?,?)", objcon2.con)
                 cmd2.Parameters.AddWithValue("@QuotNo", txtQuotNo.Text)
                 cmd2.Parameters.AddWithValue("@MoneyBack", txtMoneyBack.Text)
                 cmd2.Parameters.AddWithValue("@Rev", txtRev.Text)

@@ -69,7 +69,7 @@ Partial Public Class frmPresentation
                 ' Accrued bonus grows linearly with the year, including years past the premium
                 ' paying term. For example, SA 100000 at rate 45 per thousand gives 13500 in year
                 ' 3. The string txtSA.Text is converted to Double implicitly.
-                Dim PTermSA As Integer = CInt(txtSA.Text * CDbl(txtBonRate.Text) / 1000 * LTERM)
+                Dim PBonus As Integer = CInt(txtSA.Text * CDbl(txtBonRate.Text) / 1000 * LTERM)
 
 
                 If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) <= 3 And (cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" Or cmbPlan_No.Text = "148" Or cmbPlan_No.Text = "159" Or cmbPlan_No.Text = "162" Or cmbPlan_No.Text = "165" Or cmbPlan_No.Text = "167" Or cmbPlan_No.Text = "169" Or cmbPlan_No.Text = "171" Or cmbPlan_No.Text = "184" Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91") Then
@@ -291,7 +291,7 @@ Partial Public Class frmPresentation
                 cmd2.Parameters.AddWithValue("@PYrPre", CStr(PYrPre))
                 cmd2.Parameters.AddWithValue("@PTax", CStr(PTax))
                 cmd2.Parameters.AddWithValue("@PNetP", CStr(PNetP))
-                cmd2.Parameters.AddWithValue("@PTermSA", CStr(PTermSA))
+                cmd2.Parameters.AddWithValue("@PBonus", CStr(PBonus))
                 ' These four values come from the text boxes, so they hold whatever the branches
                 ' above last left in them, including values from earlier years.
                 cmd2.Parameters.AddWithValue("@MoneyBack", txtMoneyBack.Text)
@@ -326,7 +326,7 @@ Partial Public Class frmPresentation
                 End If
                 Dim PTax As Integer = CInt(PYrPre * CDbl(txtTaxRate.Text) / 100)
                 Dim PNetP As Integer = PYrPre - PTax
-                Dim PTermSA As Integer = CInt(txtSA.Text * CDbl(txtBonRate.Text) / 1000 * LTERM)
+                Dim PBonus As Integer = CInt(txtSA.Text * CDbl(txtBonRate.Text) / 1000 * LTERM)
 
 
                 If LTERM <= CDbl(cmbPPT.Text) And CDbl(txtLSMonth.Text) <= 3 And (cmbPlan_No.Text = "102" Or cmbPlan_No.Text = "103" Or cmbPlan_No.Text = "133" Or cmbPlan_No.Text = "136" Or cmbPlan_No.Text = "147" Or cmbPlan_No.Text = "148" Or cmbPlan_No.Text = "159" Or cmbPlan_No.Text = "162" Or cmbPlan_No.Text = "165" Or cmbPlan_No.Text = "167" Or cmbPlan_No.Text = "169" Or cmbPlan_No.Text = "171" Or cmbPlan_No.Text = "184" Or cmbPlan_No.Text = "185" Or cmbPlan_No.Text = "186" Or cmbPlan_No.Text = "2" Or cmbPlan_No.Text = "5" Or cmbPlan_No.Text = "8" Or cmbPlan_No.Text = "41" Or cmbPlan_No.Text = "48" Or cmbPlan_No.Text = "50" Or cmbPlan_No.Text = "88" Or cmbPlan_No.Text = "89" Or cmbPlan_No.Text = "90" Or cmbPlan_No.Text = "91") Then
@@ -1005,7 +1005,7 @@ Partial Public Class frmPresentation
                 cmd2.Parameters.AddWithValue("@PYrPre", CStr(PYrPre))
                 cmd2.Parameters.AddWithValue("@PTax", CStr(PTax))
                 cmd2.Parameters.AddWithValue("@PNetP", CStr(PNetP))
-                cmd2.Parameters.AddWithValue("@PTermSA", CStr(PTermSA))
+                cmd2.Parameters.AddWithValue("@PBonus", CStr(PBonus))
                 cmd2.Parameters.AddWithValue("@MoneyBack", txtMoneyBack.Text)
                 cmd2.Parameters.AddWithValue("@Rev", txtRev.Text)
                 cmd2.Parameters.AddWithValue("@SV", TextBox2.Text)
