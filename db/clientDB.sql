@@ -55,7 +55,7 @@ CREATE TABLE mpRecords ([QNO] TEXT(50), [Doc] NUMBER, [Ages] NUMBER, [SUMPREMIUM
   [SUMBON] NUMBER, [SUMMON] NUMBER, [SUMRE] NUMBER, [Siren] NUMBER, [Luni] NUMBER);
 CREATE TABLE mpClients ([QuotationNo] TEXT(50), [Client_Name] TEXT(250), [DOB] DATE, [Age] NUMBER,
   [Address1] TEXT(250), [Address2] TEXT(250), [Address3] TEXT(250), [Phone] TEXT(50));
--- Maturity = sum assured + bonus, Risk_Cover = twice the sum assured + bonus (frmMultiPlan Button5 ab, cd)
+-- Maturity = sum assured + bonus, Risk_Cover = twice the sum assured + bonus (frmMultiPlan Button5 maturity, riskCover)
 CREATE TABLE mpQuotations ([QuotationNo] TEXT(50), [Plan_Name] TEXT(100), [Term] NUMBER, [DOC] DATE, [Sum_Assured] NUMBER,
   [Mode] TEXT(20), [Premium] NUMBER, [Maturity] NUMBER, [Risk_Cover] NUMBER);
 
@@ -66,7 +66,7 @@ CREATE TABLE Plans ([Plan_No] NUMBER, [Plan_Name] TEXT(100), [Min_Age] NUMBER, [
 -- PlanTerms: terms of a plan with their premium paying term (PlanTerms, PlanPPT)
 CREATE TABLE PlanTerms ([Plan_No] NUMBER, [Term] NUMBER, [PPT] NUMBER);
 -- PremiumRates: yearly premium per thousand sum assured, with the yearly and half-yearly
--- mode rebates in percent (Faktors: txtMainFactors, txtYRebate, txtHyRebate)
+-- mode rebates in percent (Factors: txtMainFactors, txtYRebate, txtHyRebate)
 CREATE TABLE PremiumRates ([Plan_No] NUMBER, [Age] NUMBER, [Term] NUMBER, [Factors] NUMBER, [Y_Rebate] NUMBER, [HY_Rebate] NUMBER);
 -- Bonus charts: accrued bonus per thousand after Premium_Years, for commencement in
 -- January-March (CMJM50) and April-December (CMAD50); Terms is the premium paying term.

@@ -132,7 +132,7 @@ Partial Class frmMultiPlan
         Me.Label33 = New System.Windows.Forms.Label
         Me.Label34 = New System.Windows.Forms.Label
         Me.txtBasic = New System.Windows.Forms.TextBox
-        Me.lbl165 = New System.Windows.Forms.Label
+        Me.lblBasic = New System.Windows.Forms.Label
         Me.Panel1.SuspendLayout()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox5.SuspendLayout()
@@ -290,7 +290,7 @@ Partial Class frmMultiPlan
         Me.Panel1.Controls.Add(Me.txtPremium)
         Me.Panel1.Controls.Add(Me.txtBasic)
         Me.Panel1.Controls.Add(Me.txtSA)
-        Me.Panel1.Controls.Add(Me.lbl165)
+        Me.Panel1.Controls.Add(Me.lblBasic)
         Me.Panel1.Controls.Add(Me.Button5)
         Me.Panel1.Controls.Add(Me.cmbPlan_Name)
         Me.Panel1.Controls.Add(Me.txtTaxRate)
@@ -1074,14 +1074,14 @@ Partial Class frmMultiPlan
         Me.txtBasic.Size = New System.Drawing.Size(92, 20)
         Me.txtBasic.TabIndex = 99
         '
-        'lbl165
+        'lblBasic
         '
-        Me.lbl165.AutoSize = True
-        Me.lbl165.Location = New System.Drawing.Point(7, 42)
-        Me.lbl165.Name = "lbl165"
-        Me.lbl165.Size = New System.Drawing.Size(76, 13)
-        Me.lbl165.TabIndex = 98
-        Me.lbl165.Text = "Basic Premium"
+        Me.lblBasic.AutoSize = True
+        Me.lblBasic.Location = New System.Drawing.Point(7, 42)
+        Me.lblBasic.Name = "lblBasic"
+        Me.lblBasic.Size = New System.Drawing.Size(76, 13)
+        Me.lblBasic.TabIndex = 98
+        Me.lblBasic.Text = "Basic Premium"
         '
         'frmMultiPlan
         '

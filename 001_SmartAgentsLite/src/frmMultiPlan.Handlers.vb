@@ -33,7 +33,7 @@ Partial Public Class frmMultiPlan
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents txtLSMonth As System.Windows.Forms.TextBox
     Friend WithEvents txtBasic As System.Windows.Forms.TextBox
-    Friend WithEvents lbl165 As System.Windows.Forms.Label
+    Friend WithEvents lblBasic As System.Windows.Forms.Label
 
     ' Joined to ValueChanged: .NET raises it together with TextChanged, Mono's picker raises only it.
     Private Sub dtpDOB_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpDOB.ValueChanged
@@ -54,10 +54,10 @@ Partial Public Class frmMultiPlan
 
     Private Sub cmbPlan_Name_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPlan_Name.TextChanged
         If cmbPlan_Name.Text = "Jeevan Saral" Then
-            lbl165.Visible = True
+            lblBasic.Visible = True
             txtBasic.Visible = True
         Else
-            lbl165.Visible = False
+            lblBasic.Visible = False
             txtBasic.Visible = False
         End If
 
@@ -91,7 +91,7 @@ Partial Public Class frmMultiPlan
 
     Private Sub frmMultiPlan_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Button1.Enabled = False
-        lbl165.Visible = False
+        lblBasic.Visible = False
         txtBasic.Visible = False
         ComboPlanName()
         cmbMode.Text = "Select"
@@ -225,16 +225,16 @@ Partial Public Class frmMultiPlan
         ' Runs for both branches, after the premium has been set.
         AddingDataRow()
 
-        Dim xx As Integer = txtSA.Text
-        Dim yy As Double = txtBonRate.Text
+        Dim sumAssured As Integer = txtSA.Text
+        Dim bonusRate As Double = txtBonRate.Text
         ' The bonus rate applies per thousand of sum assured per year of term. For example, SA
-        ' 100000 at rate 40 over 20 years gives mm = 40 * 100 * 20 = 80000.
-        Dim zz As Double = txtSA.Text / 1000
-        Dim mm As Double = yy * zz * txtTerm.Text
-        ' ab is SA plus bonus (180000 in the example above), and cd counts SA twice (280000). Both
-        ' are rounded to whole units.
-        Dim ab As Double = CLng(mm + txtSA.Text)
-        Dim cd As Double = CLng(mm + txtSA.Text * 2)
+        ' 100000 at rate 40 over 20 years gives bonus = 40 * 100 * 20 = 80000.
+        Dim thousands As Double = txtSA.Text / 1000
+        Dim bonus As Double = bonusRate * thousands * txtTerm.Text
+        ' maturity is SA plus bonus (180000 in the example above), and riskCover counts SA twice
+        ' (280000). Both are rounded to whole units.
+        Dim maturity As Double = CLng(bonus + txtSA.Text)
+        Dim riskCover As Double = CLng(bonus + txtSA.Text * 2)
 
         Try
             If objcon.con.State = ConnectionState.Closed Then objcon.con.Open()
@@ -244,11 +244,11 @@ Partial Public Class frmMultiPlan
             cmd.Parameters.AddWithValue("?", cmbPlan_Name.Text)
             cmd.Parameters.AddWithValue("?", txtTerm.Text)
             cmd.Parameters.AddWithValue("?", dtpCDate.Text)
-            cmd.Parameters.AddWithValue("?", CStr(xx))
+            cmd.Parameters.AddWithValue("?", CStr(sumAssured))
             cmd.Parameters.AddWithValue("?", cmbMode.Text)
             cmd.Parameters.AddWithValue("?", txtPremium.Text)
-            cmd.Parameters.AddWithValue("?", CStr(ab))
-            cmd.Parameters.AddWithValue("?", CStr(cd))
+            cmd.Parameters.AddWithValue("?", CStr(maturity))
+            cmd.Parameters.AddWithValue("?", CStr(riskCover))
             cmd.ExecuteNonQuery()
 
             objcon.con.Close()
