@@ -229,18 +229,18 @@ Public Class frmOnlineFUPUpdate
             While Not reader.EndOfStream
                 ' Ten slots match Col1 to Col10 in schema.ini. At end of file, ReadLine returns
                 ' Nothing, and Join writes that as an empty field.
-                Dim anarray(9) As String
-                anarray(0) = reader.ReadLine
-                anarray(1) = reader.ReadLine
-                anarray(2) = reader.ReadLine
-                anarray(3) = reader.ReadLine
-                anarray(4) = reader.ReadLine
-                anarray(5) = reader.ReadLine
-                anarray(6) = reader.ReadLine
-                anarray(7) = reader.ReadLine
-                anarray(8) = reader.ReadLine
-                anarray(9) = reader.ReadLine
-                Dim sLine As String = String.Join(Chr(9), anarray)
+                Dim record(9) As String
+                record(0) = reader.ReadLine
+                record(1) = reader.ReadLine
+                record(2) = reader.ReadLine
+                record(3) = reader.ReadLine
+                record(4) = reader.ReadLine
+                record(5) = reader.ReadLine
+                record(6) = reader.ReadLine
+                record(7) = reader.ReadLine
+                record(8) = reader.ReadLine
+                record(9) = reader.ReadLine
+                Dim sLine As String = String.Join(Chr(9), record)
                 ' This opens without append, so NewData.txt holds exactly one record when it is
                 ' imported. The INSERT after it then adds one row per loop pass.
                 Dim outWriter = New System.IO.StreamWriter(Application.StartupPath & "\NewData.txt")
