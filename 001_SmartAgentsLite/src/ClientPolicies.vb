@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 ''' <summary>
-''' What the client forms share with frmPremiumSubmission: the policy combo filled from Customers, and the rows
-''' of one policy in a grid.
+''' What the client forms share with frmPremiumSubmission: the policy combo filled from Customers, the rows
+''' of one policy in a grid, and a row added for it.
 ''' </summary>
 Module ClientPolicies
 
@@ -37,4 +37,28 @@ Module ClientPolicies
             MessageBox.Show(ex.Message)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Adds one row for the policy to a client table and shows the policy's rows again. With no column list, the
+    ''' values follow the table's column order. False, after the error's message, when the row did not go in.
+    ''' </summary>
+    Friend Function Save(ByVal table As String, ByVal policyNo As String, ByVal grid As DataGridView, ByVal ParamArray values() As Object) As Boolean
+        Dim objcon As New ClassCon
+        Try
+            objcon.con.Open()
+            Dim cmd As New OleDbCommand("INSERT INTO " & table & " VALUES(?" & String.Concat(Enumerable.Repeat(",?", values.Length)) & ")", objcon.con)
+            cmd.Parameters.AddWithValue("?", policyNo)
+            For Each value As Object In values
+                cmd.Parameters.AddWithValue("?", value)
+            Next
+            cmd.ExecuteNonQuery()
+            objcon.con.Close()
+            MsgBox("Record Inserted Successfully ...", MsgBoxStyle.Information, "Success")
+            Load_Data(table, policyNo, grid)
+            Return True
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Return False
+        End Try
+    End Function
 End Module

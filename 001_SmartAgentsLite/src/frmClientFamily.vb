@@ -2,9 +2,6 @@ Imports System.Data
 Imports System.Data.OleDb
 Public Class frmClientFamily
 
-    Dim objcon As New ClassCon
-    Dim cmd As New OleDbCommand
-
     Private Sub frmClientFamily_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ClientPolicies.Policies(cmbSlectPolicy)
     End Sub
@@ -22,27 +19,11 @@ Public Class frmClientFamily
             MsgBox("Please select a policy ...", MsgBoxStyle.Information, "Information")
             Exit Sub
         End If
-        Try
-            If objcon.con.State = ConnectionState.Closed Then
-                objcon.con.Open()
-            End If
-            ' With no column list, the values follow the column order of ClientFamily.
-            Me.cmd = New OleDbCommand("INSERT INTO ClientFamily VALUES(?,?,?,?,?)", objcon.con)
-            cmd.Parameters.AddWithValue("?", cmbSlectPolicy.Text)
-            cmd.Parameters.AddWithValue("?", txtMember_Name.Text)
-            cmd.Parameters.AddWithValue("?", txtRelation.Text)
-            cmd.Parameters.AddWithValue("?", txtAge.Text)
-            cmd.Parameters.AddWithValue("?", txtHealth_Status.Text)
-            cmd.ExecuteNonQuery()
-            objcon.con.Close()
-            MsgBox("Record Inserted Successfully ...", MsgBoxStyle.Information, "Success")
+        If ClientPolicies.Save("ClientFamily", cmbSlectPolicy.Text, DataGridView1, txtMember_Name.Text, txtRelation.Text, txtAge.Text, txtHealth_Status.Text) Then
             Me.txtMember_Name.Text = ""
             Me.txtRelation.Text = ""
             Me.txtAge.Text = ""
             Me.txtHealth_Status.Text = ""
-            ClientPolicies.Load_Data("ClientFamily", cmbSlectPolicy.Text, DataGridView1)
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
+        End If
     End Sub
 End Class

@@ -2,9 +2,6 @@ Imports System.Data
 Imports System.Data.OleDb
 Public Class frmMedicalHistory
 
-    Dim objcon As New ClassCon
-    Dim cmd As New OleDbCommand
-
     Private Sub frmMedicalHistory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ClientPolicies.Policies(cmbSlectPolicy)
     End Sub
@@ -22,27 +19,11 @@ Public Class frmMedicalHistory
             MsgBox("Please select a policy ...", MsgBoxStyle.Information, "Information")
             Exit Sub
         End If
-        Try
-            If objcon.con.State = ConnectionState.Closed Then
-                objcon.con.Open()
-            End If
-            ' With no column list, the values follow the column order of ClientMedicalHistory.
-            Me.cmd = New OleDbCommand("INSERT INTO ClientMedicalHistory VALUES(?,?,?,?,?)", objcon.con)
-            cmd.Parameters.AddWithValue("?", cmbSlectPolicy.Text)
-            cmd.Parameters.AddWithValue("?", txtIllness.Text)
-            cmd.Parameters.AddWithValue("?", dtpIllness_Date.Text)
-            cmd.Parameters.AddWithValue("?", txtDoctor.Text)
-            cmd.Parameters.AddWithValue("?", txtDetails.Text)
-            cmd.ExecuteNonQuery()
-            objcon.con.Close()
-            MsgBox("Record Inserted Successfully ...", MsgBoxStyle.Information, "Success")
+        If ClientPolicies.Save("ClientMedicalHistory", cmbSlectPolicy.Text, DataGridView1, txtIllness.Text, dtpIllness_Date.Text, txtDoctor.Text, txtDetails.Text) Then
             Me.txtIllness.Text = ""
             Me.dtpIllness_Date.Text = Today
             Me.txtDoctor.Text = ""
             Me.txtDetails.Text = ""
-            ClientPolicies.Load_Data("ClientMedicalHistory", cmbSlectPolicy.Text, DataGridView1)
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
+        End If
     End Sub
 End Class
